@@ -1,0 +1,55 @@
+Partial Public Class XSysRecipe
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents mnuFileExit As System.Windows.Forms.MenuItem
+    Public WithEvents mnuFile As System.Windows.Forms.MenuItem
+    Public WithEvents mnuEditCut As System.Windows.Forms.MenuItem
+    Public WithEvents mnuEditCopy As System.Windows.Forms.MenuItem
+    Public WithEvents mnuEditPaste As System.Windows.Forms.MenuItem
+    Public WithEvents mnuEdit As System.Windows.Forms.MenuItem
+    Public WithEvents mnuHelpContents As System.Windows.Forms.MenuItem
+    Public WithEvents mnuHelpSearch As System.Windows.Forms.MenuItem
+    Public WithEvents mnuHelpBar1 As System.Windows.Forms.MenuItem
+    Public WithEvents mnuHelpAbout As System.Windows.Forms.MenuItem
+    Public WithEvents mnuHelp As System.Windows.Forms.MenuItem
+    Friend WithEvents ZMoveGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents CurZPosTxt As System.Windows.Forms.TextBox
+    Friend WithEvents CurZPosLbl As System.Windows.Forms.Label
+    Friend WithEvents NestPosLbl As System.Windows.Forms.Label
+    Friend WithEvents NestPosTxt As System.Windows.Forms.TextBox
+    Friend WithEvents PreheatPosLbl As System.Windows.Forms.Label
+    Friend WithEvents PreheatPosTxt As System.Windows.Forms.TextBox
+    Friend WithEvents SoakPosLbl As System.Windows.Forms.Label
+    Friend WithEvents SoakPosTxt As System.Windows.Forms.TextBox
+    Friend WithEvents ReflowPosLbl As System.Windows.Forms.Label
+    Friend WithEvents ReflowPosTxt As System.Windows.Forms.TextBox
+    Friend WithEvents BoardPosTxt As System.Windows.Forms.TextBox
+    Friend WithEvents FocusSetCmd As System.Windows.Forms.Button
+    Friend WithEvents FocusGoToCmd As System.Windows.Forms.Button
+    Friend WithEvents NestGoToCmd As System.Windows.Forms.Button
+    Friend WithEvents NestSetCmd As System.Windows.Forms.Button
+    Friend WithEvents PreheatGoToCmd As System.Windows.Forms.Button
+    Friend WithEvents PreheatSetCmd As System.Windows.Forms.Button
+    Friend WithEvents SoakGoToCmd As System.Windows.Forms.Button
+    Friend WithEvents SoakSetCmd As System.Windows.Forms.Button
+    Friend WithEvents ReflowGoToCmd As System.Windows.Forms.Button
+    Friend WithEvents ReflowSetCmd As System.Windows.Forms.Button
+    Friend WithEvents BoardPosGoToCmd As System.Windows.Forms.Button
+    Friend WithEvents BoardPosSetCmd As System.Windows.Forms.Button
+    Friend WithEvents ReflowTemperatureTxt As System.Windows.Forms.TextBox
+    Friend WithEvents ReFloTempLbl As System.Windows.Forms.Label
+    Friend WithEvents BoardPlaceGoToCmd As System.Windows.Forms.Button
+    Friend WithEvents BoardPlaceSetCmd As System.Windows.Forms.Button
+    Friend WithEvents BoardPlaceLbl As System.Windows.Forms.Label
+    Friend WithEvents BoardPlaceTxt As System.Windows.Forms.TextBox
+    Friend WithEvents BoardPosLbl As System.Windows.Forms.Label
+    Public WithEvents PreheatStartTempTxt As System.Windows.Forms.TextBox
+    Friend WithEvents FocusPosLbl As System.Windows.Forms.Label
+    Friend WithEvents FocusPosTxt As System.Windows.Forms.TextBox
+    Friend WithEvents VacSwitchFrame As System.Windows.Forms.GroupBox
+    Friend WithEvents NestBoardPlaceOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents PartDetectLbl As System.Windows.Forms.Label
+    Friend WithEvents UseVacSwitchOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents openRecipeDialog As System.Windows.Forms.OpenFileDialog
+End Class

@@ -1,0 +1,17 @@
+''' <summary>
+''' OK and Cancel close with a DialogResult; Enter and Escape press them.
+''' </summary>
+Public Class EnterPassword
+
+    Public Sub New()
+
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+End Class
