@@ -55,6 +55,9 @@ namespace JH.CommBase
                 Close();
                 throw new CommPortException("Port " + port + " cannot be opened: " + ex.Message, ex);
             }
+            // Bytes an earlier user of the line left unread are dropped, as opening a port purges them.
+            var buf = new byte[256];
+            while (Ready(0) && reader.Read(buf, 0, buf.Length) > 0) { }
             online = true;
             rxThread = new Thread(ReceiveThread) { IsBackground = true, Name = "CommBase Rx " + port };
             rxThread.Start();
@@ -90,17 +93,22 @@ namespace JH.CommBase
         [DllImport("libc", SetLastError = true)]
         private static extern int poll([In, Out] PollFd[] fds, UIntPtr nfds, int timeout);
 
+        private bool Ready(int timeout)
+        {
+            var fds = new[] { new PollFd { fd = reader.SafeFileHandle.DangerousGetHandle().ToInt32(), events = 1 } };
+            return poll(fds, (UIntPtr)1, timeout) > 0;
+        }
+
         // Waits for input in short slices, so that Close stops the thread without it ever taking
         // bytes meant for the port's next owner.
         private void ReceiveThread()
         {
-            var fds = new[] { new PollFd { fd = reader.SafeFileHandle.DangerousGetHandle().ToInt32(), events = 1 } };
             var buf = new byte[256];
             try
             {
                 while (online)
                 {
-                    if (poll(fds, (UIntPtr)1, 100) <= 0 || !online) continue;
+                    if (!Ready(100) || !online) continue;
                     int n = reader.Read(buf, 0, buf.Length);
                     if (n <= 0) break;
                     for (int i = 0; i < n; i++) OnRxChar(buf[i]);
