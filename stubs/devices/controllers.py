@@ -183,10 +183,12 @@ def poke(name):
     try:
         with open(path) as f:
             text = f.read().strip().lower()
-        os.remove(path)
-        return text or "on"
     except OSError:
         return None
+    if name == "fault" and not text:
+        return None                     # still being written
+    os.remove(path)
+    return text or "on"
 
 
 def main():
