@@ -8,6 +8,9 @@ namespace AxiPlotLibrary
 	// 
 	// IiPlotX Event Wrappers 
 	// 
+	public delegate void IiPlotXEvents_OnAnnotationCoordinatesChangeEventHandler(object sender, IiPlotXEvents_OnAnnotationCoordinatesChangeEvent e); 
+	public delegate void IiPlotXEvents_OnAnnotationCoordinatesChangeFinishedEventHandler(object sender, IiPlotXEvents_OnAnnotationCoordinatesChangeFinishedEvent e); 
+	public delegate void IiPlotXEvents_OnBeforeDataCursorUpdateEventHandler(object sender, IiPlotXEvents_OnBeforeDataCursorUpdateEvent e); 
 	public delegate void IiPlotXEvents_OnBeforeToolBarButtonClickEventHandler(object sender, IiPlotXEvents_OnBeforeToolBarButtonClickEvent e); 
 	/// <summary>
 	/// Every delegate here returns void. Nothing a handler returns reaches the raising control, so
@@ -175,16 +178,12 @@ namespace AxiPlotLibrary
 	// 
 	public delegate void IiXYPlotXEvents_OnAnnotationCoordinatesChangeEventHandler(object sender, IiXYPlotXEvents_OnAnnotationCoordinatesChangeEvent e); 
 	/// <summary>
-	/// The XY plot set is not a copy of the plain plot set. It adds delegates for annotation
-	/// coordinate changes, their finished form, and the step before a data cursor update. Code that
-	/// switches a form from one control kind to the other must rebind handlers for these
-	/// separately. Their event types are distinct, so a handler written for one set will not bind
-	/// to the other unless its second parameter is declared as a base type both share.
+	/// The XY plot set is not the plain plot set. Code that switches a form from one control kind
+	/// to the other must rebind its handlers. Their event types are distinct, so a handler written
+	/// for one set will not bind to the other unless its second parameter is declared as a base
+	/// type both share.
 	/// </summary>
 	public delegate void IiXYPlotXEvents_OnAnnotationCoordinatesChangeFinishedEventHandler(object sender, IiXYPlotXEvents_OnAnnotationCoordinatesChangeFinishedEvent e); 
-	/// <summary>
-	/// This "Before" delegate has no counterpart in the plain plot set.
-	/// </summary>
 	public delegate void IiXYPlotXEvents_OnBeforeDataCursorUpdateEventHandler(object sender, IiXYPlotXEvents_OnBeforeDataCursorUpdateEvent e); 
 	public delegate void IiXYPlotXEvents_OnBeforeToolBarButtonClickEventHandler(object sender, IiXYPlotXEvents_OnBeforeToolBarButtonClickEvent e); 
 	public delegate void IiXYPlotXEvents_OnBeforeZoomBoxEventHandler(object sender, IiXYPlotXEvents_OnBeforeZoomBoxEvent e); 
