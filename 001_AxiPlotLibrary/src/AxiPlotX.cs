@@ -10,7 +10,9 @@ namespace AxiPlotLibrary
     /// same null check, events with RaiseOnOn methods, OcxState, ISupportInitialize), but it is
     /// not an AxHost: under Mono on Linux there is no ActiveX, an AxHost can never be shown (its
     /// CreateHandle throws) and its connection-point and activation calls throw. So it derives
-    /// from Control.
+    /// from Control, creates the plot's stand-in (iPlotLibrary.iPlotX) as its ocx, shows it over
+    /// its whole area and hands it its AxiPlotXEventMulticaster, through which the plot's
+    /// callbacks reach the events below.
     /// </summary>
     [System.ComponentModel.DesignTimeVisibleAttribute(true)]
     [System.ComponentModel.DefaultEventAttribute("OnClick")]
@@ -31,7 +33,12 @@ namespace AxiPlotLibrary
 
         public AxiPlotX()
         {
+            iPlotLibrary.iPlotX plot = new iPlotLibrary.iPlotX();
+            plot.Dock = DockStyle.Fill;
+            this.Controls.Add(plot);
+            this.ocx = plot;
             this.eventMulticaster = new AxiPlotXEventMulticaster(this);
+            plot.Advise(this.eventMulticaster);
         }
 
         /// <summary>
