@@ -4,7 +4,7 @@
 // hands it (Advise). Only what ObriRenControl, its tools and XSysRecipe call is here.
 //
 // Its default layout: four channels in distinct colours, one X axis, two Y axes (channel 2 on the
-// second, the others on the first), a data view, a legend and a toolbar (Resume, Pause). While
+// second, the others on the first), a data view, a legend (hidden) and a toolbar (Resume, Pause). While
 // resumed the X axis follows data added outside it and the Y axes widen to keep the data in
 // view. Positions in data view percent run from 0 to 100. Data files are its own text format:
 // a header line, then "channel<TAB>x<TAB>y" per point.
@@ -597,10 +597,12 @@ namespace iPlotLibrary
         }
     }
 
+    /// <summary>Hidden at first: the HMI shows the channel colours beside the plot, and the print
+    /// handler hides the legend again after its snapshot.</summary>
     class PlotLegend : iPlotLegendX
     {
         internal iPlotX owner;
-        bool visible = true;
+        bool visible;
         uint fontColor = iPlotX.Ole(Color.White);
         public bool Visible { get { return visible; } set { visible = value; owner.Changed(); } }
         public uint FontColor { get { return fontColor; } set { fontColor = value; owner.Changed(); } }
