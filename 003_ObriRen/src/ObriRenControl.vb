@@ -112,8 +112,10 @@ Public Class ObriRenControl
             Case 1       ' Left
             Case 2       ' Right
                 ' The point is taken relative to this control. Load puts the plot at (0, 0), so
-                ' the two share an origin.
-                Me.DefaultContextMenu.Show(Me, New Point(e.x, e.y))
+                ' the two share an origin. The menu opens once the plot's other handlers of this
+                ' press have run, so a command picked in it (which may delete a tool) runs after
+                ' them, as it does when the menu posts the command.
+                Me.BeginInvoke(New MethodInvoker(Sub() Me.DefaultContextMenu.Show(Me, New Point(e.x, e.y))))
             Case 4   ' Middle
 
         End Select

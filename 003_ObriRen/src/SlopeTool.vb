@@ -352,6 +352,9 @@ Friend Class SlopeTool
   ''' of the rest. After this, any member that touches an annotation or the plot fails on Nothing.
   ''' </summary>
   Public Sub Delete()
+    RemoveHandler plot.OnMouseDownDataView, AddressOf OnMouseDownDataView
+    RemoveHandler plot.OnXAxisMinSpanChange, AddressOf XAxisMinSpanChange
+    RemoveHandler plot.OnYAxisMinSpanChange, AddressOf YAxisMinSpanChange
     plot.DeleteAnnotation(plot.GetAnnotationIndexByName(Line.Name))
     plot.DeleteAnnotation(plot.GetAnnotationIndexByName(EndRect.Name))
     plot.DeleteAnnotation(plot.GetAnnotationIndexByName(StartRect.Name))

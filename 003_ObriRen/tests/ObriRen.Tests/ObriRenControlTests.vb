@@ -50,6 +50,24 @@ Public Class ObriRenControlTests
         t.Start()
     End Sub
 
+    ''' <summary>
+    ''' Presses a button on the data view and, when the menu opens, picks itemName (if any) in it.
+    ''' Returns whether the menu opened.
+    ''' </summary>
+    Private Function PressAndPick(button As Short, itemName As String) As Boolean
+        Dim menu = Part(Of ContextMenu)("DefaultContextMenu")
+        Dim opened = False
+        AddHandler menu.Popup, Sub()
+                                   opened = True
+                                   If itemName IsNot Nothing Then Part(Of MenuItem)(itemName).PerformClick()
+                                   ' Without items Show returns at once instead of waiting for the operator.
+                                   menu.MenuItems.Clear()
+                               End Sub
+        events.OnMouseDownDataView(0, button, 0, 100, 100)
+        Application.DoEvents()
+        Return opened
+    End Function
+
     Private Function Ann(name As String) As iPlotLibrary.iPlotAnnotationX
         Return plot.Annotation(plot.GetAnnotationIndexByName(name))
     End Function
@@ -121,11 +139,8 @@ Public Class ObriRenControlTests
 
     <Fact>
     Public Sub OnlyTheRightButtonOnTheDataViewOpensTheMenu()
-        Dim menu = Part(Of ContextMenu)("DefaultContextMenu")
-        ' Show keeps the menu open until the operator picks; the test stops it as it opens.
-        AddHandler menu.Popup, Sub() Throw New InvalidOperationException("menu opened")
-        events.OnMouseDownDataView(0, 1, 0, 100, 100)
-        Assert.Throws(Of InvalidOperationException)(Sub() events.OnMouseDownDataView(0, 2, 0, 100, 100))
+        Assert.False(PressAndPick(1, Nothing))
+        Assert.True(PressAndPick(2, Nothing))
 
         Dim cancel As Boolean = False
         events.OnPopupMenuChannel(0, cancel, 100, 100)
@@ -280,7 +295,8 @@ Public Class ObriRenControlTests
         hide.PerformClick()
         Assert.True(Ann(marker).Visible)
 
-        Part(Of MenuItem)("DefaultMenuToolsClearMarks").PerformClick()
+        PressAndPick(2, "DefaultMenuToolsClearMarks")
+        plot.XAxis(0).Min = 30 * ONE_SECOND
         Assert.Equal(-1, plot.GetAnnotationIndexByName(marker))
         Assert.Equal(-1, plot.GetAnnotationIndexByName("TimeBetweenXStart"))
     End Sub
