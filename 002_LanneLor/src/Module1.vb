@@ -78,6 +78,7 @@ Module Module1
 
         ' load recipe here
         CurrentRecipe = New RecipeClass.Recipe
+        If config.LastRecipe <> "" Then CurrentRecipeFile = Path.Combine(config.RecipePath, config.LastRecipe)
 
         windowIcon = New Icon(Application.StartupPath & "\hmi.ico")
         fMainForm = New frmMain

@@ -4,6 +4,49 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        MyBase.New()
+        FirstLoad = True
+        stageDoneEvent = New System.Threading.AutoResetEvent(False)
+        InitializeComponent()
+    End Sub
+
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+    Public WithEvents MainMenu1 As System.Windows.Forms.MainMenu
+    Public WithEvents mnuFileOpen As System.Windows.Forms.MenuItem
+    Public WithEvents mnuFileBar0 As System.Windows.Forms.MenuItem
+    Public WithEvents mnuFileSave As System.Windows.Forms.MenuItem
+    Public WithEvents mnuFileSaveAs As System.Windows.Forms.MenuItem
+    Public WithEvents mnuFileBar1 As System.Windows.Forms.MenuItem
+    Public WithEvents mnuFileExit As System.Windows.Forms.MenuItem
+    Public WithEvents PartTempLbl As Label
+    Public WithEvents BoardTempLbl As Label
+    Public WithEvents TopHeaterTempLbl As Label
+
+    Private thread1 As System.Threading.Thread
+    Private totalTime As TimeSpan
+    Private stageTime As TimeSpan
+    ' The plot's X axis counts OLE days.
+    Private Const oneSecond As Double = 1 / 86400
+    Private markerPreheat, markerSoak, markerReflow As String
+    Private iBottomCount, iTopCount, iBotHeat, iTopHeat As Integer
+    Private processStopped As Boolean
+
+    Private hasp1 As Aladdin.HASP.Hasp
+    Private feature As Aladdin.HASP.HaspFeature
+    Private status As Aladdin.HASP.HaspStatus
+    Private vendorCode As String = ""
+
+
     ''' <summary>
     ''' Removing WithEvents from any of these fields breaks every Handles clause that names it.
     ''' Public fields can be reached from outside the assembly, while Friend ones only from inside
