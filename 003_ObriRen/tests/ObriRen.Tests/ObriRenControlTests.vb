@@ -113,6 +113,8 @@ Public Class ObriRenControlTests
         Assert.Equal(0, plot.Channel(0).Count)
         Assert.Equal(-1, plot.GetAnnotationIndexByName(marker))
         Assert.Equal(360 * ONE_SECOND, plot.XAxis(0).Span, 9)
+        processPlot.AddXY(0, 400 * ONE_SECOND, 100)
+        Assert.True(plot.XAxis(0).Min + plot.XAxis(0).Span >= 400 * ONE_SECOND)
     End Sub
 
     <Fact>
