@@ -8,8 +8,8 @@
 // resumed the X axis follows data added outside it and the Y axes widen to keep the data in
 // view. Positions in data view percent run from 0 to 100. Data files are its own text format:
 // a header line, then "channel<TAB>x<TAB>y" per point.
-// libgdiplus writes no metafiles: SaveImageToMetaFile throws NotSupportedException; and it writes
-// no progressive JPEG, so that flag is ignored.
+// libgdiplus writes no metafiles, so SaveImageToMetaFile writes its own; and it writes no
+// progressive JPEG, so that flag is ignored.
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -163,9 +163,28 @@ namespace iPlotLibrary
             using (Image i = GetSnapShotPicture()) i.Save(fileName, ImageFormat.Bmp);
         }
 
+        // libgdiplus records no metafiles, so the snapshot is written as an enhanced metafile by hand:
+        // a header, one StretchDIBits record holding the picture as a 32-bit DIB, and the end record.
         public void SaveImageToMetaFile(string fileName)
         {
-            throw new NotSupportedException("libgdiplus cannot write metafiles; save the plot as .png, .jpg or .bmp");
+            using (Bitmap b = (Bitmap)GetSnapShotPicture())
+            using (BinaryWriter w = new BinaryWriter(File.Create(fileName)))
+            {
+                int cx = b.Width, cy = b.Height, bits = cx * cy * 4, stretch = 80 + 40 + bits;
+                int[] bounds = { 0, 0, cx - 1, cy - 1 };
+                w.Write(1); w.Write(88); Array.ForEach(bounds, w.Write);
+                Array.ForEach(new[] { 0, 0, (cx - 1) * 2540 / 96, (cy - 1) * 2540 / 96 }, w.Write);
+                w.Write(0x464D4520); w.Write(0x10000); w.Write(88 + stretch + 20); w.Write(3);
+                w.Write((short)1); w.Write((short)0); w.Write(0); w.Write(0); w.Write(0);
+                w.Write(1920); w.Write(1080); w.Write(508); w.Write(286);
+                w.Write(81); w.Write(stretch); Array.ForEach(bounds, w.Write);
+                Array.ForEach(new[] { 0, 0, 0, 0, cx, cy, 80, 40, 120, bits, 0, 0x00CC0020, cx, cy }, w.Write);
+                Array.ForEach(new[] { 40, cx, cy }, w.Write); w.Write((short)1); w.Write((short)32);
+                Array.ForEach(new[] { 0, bits, 0, 0, 0, 0 }, w.Write);
+                for (int y = cy - 1; y >= 0; y--)
+                    for (int x = 0; x < cx; x++) w.Write(b.GetPixel(x, y).ToArgb());
+                Array.ForEach(new[] { 14, 20, 0, 16, 20 }, w.Write);
+            }
         }
         #endregion
 
