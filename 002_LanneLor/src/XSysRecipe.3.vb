@@ -66,13 +66,15 @@ Partial Public Class XSysRecipe
             .Title = "Select Recipe Template"
             .Filter = "Recipe Templates (*.rct)|*.rct"
             .FileName = ""
-            If .ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ' Cancel leaves FileName empty, which offers a blank recipe below.
+            .ShowDialog()
 
                 If .FileName <> "" Then
                     Dim myNewTemplate As New IO.FileStream(.FileName, IO.FileMode.Open)
                     Try
                         Dim sc As New System.Runtime.Serialization.StreamingContext(Runtime.Serialization.StreamingContextStates.File)
                         Dim sp As New System.Runtime.Serialization.Formatters.Soap.SoapFormatter(Nothing, sc)
+                        sp.Binder = New RecipeClass.OldRecipeDeserializationBinder
 
                         CurrentRecipe = CType(sp.Deserialize(myNewTemplate), RecipeClass.Recipe)
                         myNewTemplate.Close()
@@ -94,7 +96,6 @@ Partial Public Class XSysRecipe
                         ReCalcHeatingRates()
                     End If
                 End If
-            End If
         End With
 
     End Sub

@@ -123,6 +123,8 @@ Partial Public Class frmMain
 					tplc.SetAnalogVacuumThreshold(config.AnalogVacuumThreshold)
 				End If
 			End If
+		Else
+			LayoutManual()
 		End If
 
 		If config.CameraAvailable Then
@@ -392,9 +394,9 @@ Partial Public Class frmMain
 		Dim updateTime As Long = Now.Ticks
 
 		' update total time on screen
-		totalTime = System.TimeSpan.FromTicks(updateTime - processStartTime)
+		Dim elapsed As TimeSpan = System.TimeSpan.FromTicks(updateTime - processStartTime)
 
-		lblTotalTimeElapsed.Text = String.Format("{0:0}:{1:00}", totalTime.Minutes, totalTime.Seconds)
+		lblTotalTimeElapsed.Text = String.Format("{0:0}:{1:00}", elapsed.Minutes, elapsed.Seconds)
 
 		Select Case CurrentStage
 			Case RecipeClass.HeatStage.Board

@@ -71,6 +71,8 @@ Partial Public Class frmMain
                 wrd.Output(WRDCntl.Outputs.LowAir) = True
                 wrd.Output(WRDCntl.Outputs.MedAir) = True
         End Select
+        ' The top heater takes a setpoint only once the pressure switch reads the air.
+        Threading.SpinWait.SpinUntil(Function() wrd(WRDCntl.Inputs.Pressure), 2000)
     End Sub
 
     Private Sub chkPart_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPart.CheckedChanged
@@ -274,6 +276,8 @@ Partial Public Class frmMain
         ' Clearing the field keeps it empty whenever no screen is open, so the next request
         ' creates a new instance.
         recipeScreen = Nothing
+        ' Activated, which shows the edited recipe again, is not raised without a window manager.
+        LoadRecipe(CurrentRecipe)
     End Sub
 
     Private Sub cfgPanel_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cfgPanel.Closed
