@@ -88,8 +88,8 @@ Public Class WRDCntl
         updateQ.Add(New Update(AddressOf UpdateInputs))
         updateQ.Add(New Update(AddressOf UpdateThermos))
         updateQ.Add(New Update(AddressOf UpdateKeys))
-        commThread.Start()
         connected = True
+        commThread.Start()
         retval = True
 
         Return retval

@@ -409,7 +409,7 @@ Partial Public Class frmMain
 
                     If s.SavePlotData Then
                         'Save the data collected by the user
-                        processPlot.SaveDataToFile(System.IO.Path.GetFileNameWithoutExtension(CurrentRecipeFile) & ".obriren")
+                        processPlot.SaveDataToFile(System.IO.Path.Combine(processPlot.DataPath, System.IO.Path.GetFileNameWithoutExtension(CurrentRecipeFile) & ".obriren"))
                     End If
                 End If
             End If
@@ -511,7 +511,7 @@ Partial Public Class frmMain
 
                     If s.SavePlotData Then
                         'Save the data collected by the user
-                        processPlot.SaveDataToFile(System.IO.Path.GetFileNameWithoutExtension(CurrentRecipeFile) & ".obriren")
+                        processPlot.SaveDataToFile(System.IO.Path.Combine(processPlot.DataPath, System.IO.Path.GetFileNameWithoutExtension(CurrentRecipeFile) & ".obriren"))
                     End If
                 End If
             End If
@@ -525,6 +525,246 @@ Partial Public Class frmMain
 
             Debug.WriteLine("Exception in RunInstallation: " & ex.Message)
         End Try
+    End Sub
+
+    Private Sub RunInstallation()
+
+        Try
+
+            processStartTime = Now.Ticks
+
+            'Pick the part up from the nest
+            tplc.Output(TriPLC.Outputs.Optics) = True
+            MoveZAxis(CurrentRecipe.NestZPos)
+            tplc.Output(TriPLC.Outputs.Nest) = False
+            MessageBox.Show("Place part in nest.")
+            If Not PickPart() Then Exit Sub
+            tplc.Output(TriPLC.Outputs.Nest) = True
+
+            If Not AlignPart() Then Exit Sub
+
+            'Place the part on the board
+            MoveZAxis(CurrentRecipe.BoardPlaceZ)
+            wrd.Output(WRDCntl.Outputs.Vacuum) = False
+            MoveZAxis(CurrentRecipe.PreheatZPos)
+
+            StageLblAlignment.BackColor = Color.FromArgb(255, 255, 128)
+
+            StageLblBoardPreheat.BackColor = Color.Yellow
+
+            currentStageStartTime = Now.Ticks
+            graphTime = Now.Ticks
+            CurrentStage = RecipeClass.HeatStage.Board
+            processPlot.Invoke(New ObriRenAddTargetTempMarkerDelegate(AddressOf PlotAddTargetTempMarker), processPlot, CDbl(CurrentRecipe.PreheatStartTemp), 1, "BT", processPlot.ChannelColor(1))
+
+            wrd.BottomHeaterPower = CurrentRecipe.BoardHeaterPower
+            SetBoardHeaterZones(CType(CurrentRecipe.HeatingZones, Short))
+
+            stageDoneEvent.WaitOne()
+
+            SetAirFlowRate(CurrentRecipe.PreheatData.AirFlow)
+            wrd.BottomHeaterPower = CurrentRecipe.PreheatData.BoardHeaterPower
+            wrd.TopHeaterSetpoint = CurrentRecipe.PreheatData.HeaterTemp
+
+            stageDoneEvent.WaitOne()
+
+            SetAirFlowRate(CurrentRecipe.SoakData.AirFlow)
+            wrd.BottomHeaterPower = CurrentRecipe.SoakData.BoardHeaterPower
+            wrd.TopHeaterSetpoint = CurrentRecipe.SoakData.HeaterTemp
+            MoveZAxis(CurrentRecipe.SoakZPos)
+
+            stageDoneEvent.WaitOne()
+
+            SetAirFlowRate(CurrentRecipe.ReflowData.AirFlow)
+            wrd.BottomHeaterPower = CurrentRecipe.ReflowData.BoardHeaterPower
+            wrd.TopHeaterSetpoint = CurrentRecipe.ReflowData.HeaterTemp
+            MoveZAxis(CurrentRecipe.ReflowZPos)
+
+            stageDoneEvent.WaitOne()
+
+            wrd.BottomHeaterPower = 0
+            wrd.TopHeaterSetpoint = 0
+
+            SetAirFlowRate(CurrentRecipe.CoolingData.AirFlow)
+
+            stageDoneEvent.WaitOne()
+
+            FinishProcessRun()
+
+        Catch tae As Threading.ThreadAbortException
+            Debug.WriteLine("Thread aborted")
+        Catch ex As Exception
+            myTrace.WriteLine("Exception in Installation Sequence: " & ex.Message)
+
+            Debug.WriteLine("Exception in RunInstallation: " & ex.Message)
+
+        End Try
+    End Sub
+
+    Private Sub RunRemoval()
+
+        Try
+            processStartTime = Now.Ticks
+
+            tplc.Output(TriPLC.Outputs.Nest) = True
+            tplc.Output(TriPLC.Outputs.Optics) = True
+
+            If Not AlignPart() Then Exit Sub
+
+            MoveZAxis(CurrentRecipe.PreheatZPos)
+
+            'Set the values in the stage display
+            StageLblAlignment.BackColor = Color.FromArgb(255, 255, 128)
+
+            StageLblBoardPreheat.BackColor = Color.Yellow
+
+            currentStageStartTime = Now.Ticks
+            graphTime = Now.Ticks
+            CurrentStage = RecipeClass.HeatStage.Board
+            processPlot.Invoke(New ObriRenAddTargetTempMarkerDelegate(AddressOf PlotAddTargetTempMarker), processPlot, CDbl(CurrentRecipe.PreheatStartTemp), 1, "BT", processPlot.ChannelColor(1))
+
+            wrd.BottomHeaterPower = CurrentRecipe.BoardHeaterPower
+            SetBoardHeaterZones(CType(CurrentRecipe.HeatingZones, Short))
+
+            stageDoneEvent.WaitOne()
+
+            SetAirFlowRate(CurrentRecipe.PreheatData.AirFlow)
+            wrd.BottomHeaterPower = CurrentRecipe.PreheatData.BoardHeaterPower
+            wrd.TopHeaterSetpoint = CurrentRecipe.PreheatData.HeaterTemp
+
+            stageDoneEvent.WaitOne()
+
+            SetAirFlowRate(CurrentRecipe.SoakData.AirFlow)
+            wrd.BottomHeaterPower = CurrentRecipe.SoakData.BoardHeaterPower
+            wrd.TopHeaterSetpoint = CurrentRecipe.SoakData.HeaterTemp
+            MoveZAxis(CurrentRecipe.SoakZPos)
+
+            stageDoneEvent.WaitOne()
+
+            SetAirFlowRate(CurrentRecipe.ReflowData.AirFlow)
+            wrd.BottomHeaterPower = CurrentRecipe.ReflowData.BoardHeaterPower
+            wrd.TopHeaterSetpoint = CurrentRecipe.ReflowData.HeaterTemp
+            MoveZAxis(CurrentRecipe.ReflowZPos)
+
+            stageDoneEvent.WaitOne()
+
+            'Lift the part off the board
+            MoveZAxis(CurrentRecipe.BoardZPos)
+            If Not PickPart() Then Exit Sub
+
+            wrd.TopHeaterSetpoint = 0
+            wrd.BottomHeaterPower = 0
+            wrd.Output(WRDCntl.Outputs.LowAir) = False
+            wrd.Output(WRDCntl.Outputs.MedAir) = False
+
+            'Place the part in the nest
+            MoveZAxis(CurrentRecipe.NestZPos)
+            tplc.Output(TriPLC.Outputs.Nest) = False
+            MoveZAxis(CurrentRecipe.NestPlaceZ)
+            wrd.Output(WRDCntl.Outputs.Vacuum) = False
+
+            SetAirFlowRate(CurrentRecipe.CoolingData.AirFlow)
+
+            stageDoneEvent.WaitOne()
+
+            FinishProcessRun()
+
+        Catch tae As Threading.ThreadAbortException
+            Debug.WriteLine("Thread aborted")
+        Catch ex As Exception
+            myTrace.WriteLine("Exception in Removal Sequence: " & ex.Message)
+
+            Debug.WriteLine("Exception in RunRemoval: " & ex.Message)
+        End Try
+    End Sub
+
+    'Waits until the nest and optics are clear of the target (outputs on), then moves the Z axis and waits for the move to end
+    Private Sub MoveZAxis(ByVal Position As Single)
+        Do While Not CheckPosition(Position)
+            Thread.Sleep(100)
+        Loop
+        tplc.AxisMoveAbsolute(TriPLC.AxisNumber.Axis1, Position)
+        Do While tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1)
+            Thread.Sleep(100)
+        Loop
+    End Sub
+
+    'Turns the vacuum on; with vacuum switch part detect, a part the switch does not sense stops the cycle
+    Private Function PickPart() As Boolean
+        wrd.Output(WRDCntl.Outputs.Vacuum) = True
+        Thread.Sleep(500)
+        If config.AnalogVacuumSwitch Then tplc.SetVacuumSwitch()
+        Thread.Sleep(500)
+
+        If CurrentRecipe.PartDetect = RecipeClass.PartDetectMethod.VacuumSwitch And Not tplc.VacuumSwitch Then
+            wrd.Output(WRDCntl.Outputs.Vacuum) = False
+            MessageBox.Show("The vacuum switch did not detect the part.", "Part Not Detected", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            BeginInvoke(New EventHandler(AddressOf StopCmd_Click), New Object() {StopCmd, EventArgs.Empty})
+            Return False
+        End If
+        Return True
+    End Function
+
+    'Aligns the part at the focus position through the optics; Cancel on the camera view stops the cycle
+    Private Function AlignPart() As Boolean
+        MoveZAxis(CurrentRecipe.FocusZPos)
+        tplc.Output(TriPLC.Outputs.Optics) = False
+
+        If config.CameraAvailable Then
+            AlignDone = False
+            camView.Invoke(New MethodInvoker(AddressOf camView.Show))
+            Do While camView.Visible
+                Thread.Sleep(100)
+            Loop
+        Else
+            MessageBox.Show("Waiting for part alignment...")
+            AlignDone = True
+        End If
+
+        tplc.Output(TriPLC.Outputs.Optics) = True
+        If Not AlignDone Then BeginInvoke(New EventHandler(AddressOf StopCmd_Click), New Object() {StopCmd, EventArgs.Empty})
+        Return AlignDone
+    End Function
+
+    'Turns the air off, stops the timers and offers to save the teach values
+    Private Sub FinishProcessRun()
+        wrd.Output(WRDCntl.Outputs.LowAir) = False
+        wrd.Output(WRDCntl.Outputs.MedAir) = False
+        If config.AirN2Solenoid Then wrd.Output(WRDCntl.Outputs.Auxilliary) = False
+
+        ProcessTimer.Stop()
+        graphTimer.Stop()
+        stageTimer.Stop()
+
+        If Teaching Then
+            'Ask the user if they want to save the new teach values
+            Dim s As SaveTeachDialog = New SaveTeachDialog
+
+            If s.ShowDialog = System.Windows.Forms.DialogResult.Yes Then
+                Dim File As IO.FileStream
+                Try
+                    File = New IO.FileStream(CurrentRecipeFile, IO.FileMode.Create)
+                Catch ex As Exception
+                    MsgBox("Cannot create/save file " & CurrentRecipeFile & "!")
+                    Exit Sub
+                End Try
+                Try
+                    Dim formatter As New Runtime.Serialization.Formatters.Soap.SoapFormatter(Nothing, New StreamingContext(StreamingContextStates.File))
+                    formatter.Serialize(File, CurrentRecipe)
+                    File.Close()
+                Catch ex As Exception
+                    MsgBox("Cannot serialize file " & CurrentRecipeFile)
+                    Exit Sub
+                End Try
+
+                If s.SavePlotData Then
+                    'Save the data collected by the user
+                    processPlot.SaveDataToFile(System.IO.Path.Combine(processPlot.DataPath, System.IO.Path.GetFileNameWithoutExtension(CurrentRecipeFile) & ".obriren"))
+                End If
+            End If
+        End If
+
+        EndOfProcessRun()
     End Sub
 
     Private Sub btnEnableGraph_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEnableGraph.CheckedChanged
