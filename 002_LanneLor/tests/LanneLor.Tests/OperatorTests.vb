@@ -20,6 +20,8 @@ Public Class OperatorTests
     Private main As frmMain
     Private program As Thread
     Private closing, answering As Boolean
+    ''' <summary>The dialog just answered, until it is gone (a file dialog's form comes back for the next use).</summary>
+    Private closed As Form
 
     Public Sub New()
         Devices("start.sh")
@@ -78,8 +80,9 @@ Public Class OperatorTests
     Private Sub PlayOperator()
         Do Until closing
             Try
+                If closed IsNot Nothing AndAlso Not closed.Visible Then closed = Nothing
                 For Each f As Form In Application.OpenForms
-                    If f.Modal AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then Answer(f)
+                    If f.Modal AndAlso f.Visible AndAlso f IsNot closed Then Answer(f)
                 Next
             Catch ex As InvalidOperationException
             End Try
@@ -94,12 +97,14 @@ Public Class OperatorTests
             SyncLock said
                 said.Add(CStr(text.GetValue(f)))
             End SyncLock
+            closed = f
             f.Invoke(New MethodInvoker(Sub() f.DialogResult = DialogResult.Yes))
         ElseIf Not answering AndAlso answers.Count > 0 Then
             answering = True
             Dim reply As Action(Of Form) = answers.Dequeue()
             f.BeginInvoke(New MethodInvoker(Sub()
                                                 reply(f)
+                                                If f.DialogResult <> DialogResult.None Then closed = f
                                                 answering = False
                                             End Sub))
         End If
@@ -178,9 +183,9 @@ Public Class OperatorTests
         Assert.True(OnScreen(Function() main.pnlManualControl.Visible))
         Typed("opts")
         OnScreen(Sub() main.mnuViewOptions.PerformClick())
-        Assert.True(OnScreen(Function() Application.OpenForms.OfType(Of Configuration).Any()))
+        Assert.True(OnScreen(Function() Application.OpenForms.OfType(Of Configuration).Any(Function(f) f.Owner Is main)))
         Click(main.ChgEditCmd)
-        Assert.True(OnScreen(Function() Application.OpenForms.OfType(Of XSysRecipe).Any()))
+        Assert.True(OnScreen(Function() Application.OpenForms.OfType(Of XSysRecipe).Any(Function(f) f.Owner Is main)))
         Assert.Single(said)
     End Sub
 
@@ -254,5 +259,249 @@ Public Class OperatorTests
         Assert.Equal(1.5!, config.FullSpeed)
         Assert.Equal(1.5!, MIRENOConfigSettings.Load(CONFIG_FILE).FullSpeed)
         Assert.Equal("You must restart the software before these settings will take effect.", said.Last())
+    End Sub
+
+    <Fact>
+    Public Sub RecipeFilesSaveAsOpenAndSaveOnTheMainWindowOlderOnesToo()
+        Launch()
+        CurrentRecipe.Description = {"Board 7", "rev B"}
+        CurrentRecipe.AlwaysUseBoardTC = True
+        CurrentRecipe.SoakData.Time = TimeSpan.FromSeconds(75)
+        Dim saved As String = Path.Combine(dir, "board7.rcp")
+        Chosen(saved)
+        OnScreen(Sub() main.mnuFileSaveAs.PerformClick())
+        Assert.Equal("board7", OnScreen(Function() main.FileNameTxt.Text))
+        ' An older recipe: minor version 3 without Always_Monitor_Board_TC, under the old assembly name.
+        Dim older As String = Path.Combine(dir, "older.rcp")
+        Dim text As String = File.ReadAllText(saved).Replace("<Minor_Recipe_Version>4<", "<Minor_Recipe_Version>3<").Replace("/LanneLor/HMI""", "/LanneLor/LanneLor""")
+        File.WriteAllText(older, RegularExpressions.Regex.Replace(text, "<Always_Monitor_Board_TC>\w+</Always_Monitor_Board_TC>", ""))
+        Chosen(older)
+        OnScreen(Sub() main.mnuFileOpen.PerformClick())
+        Assert.Equal("older", OnScreen(Function() main.FileNameTxt.Text))
+        Assert.Equal({"Board 7", "rev B"}, OnScreen(Function() main.RecipeDescTxt.Lines))
+        Assert.Equal(TimeSpan.FromSeconds(75), CurrentRecipe.SoakData.Time)
+        Assert.False(CurrentRecipe.AlwaysUseBoardTC)
+        OnScreen(Sub() main.mnuFileSave.PerformClick())
+        Assert.Contains("<Always_Monitor_Board_TC>false</Always_Monitor_Board_TC>", File.ReadAllText(older))
+        Assert.Empty(said)
+    End Sub
+
+    <Fact>
+    Public Sub TheRecipeBinderTakesOnlyRecipeTypes()
+        Dim binder As New RecipeClass.OldRecipeDeserializationBinder
+        Assert.Equal(GetType(RecipeClass.HeatStageData), binder.BindToType("LanneLor, Version=1.0.0.0", "LanneLor.RecipeClass+HeatStageData"))
+        Assert.Throws(Of Runtime.Serialization.SerializationException)(Function() binder.BindToType("mscorlib", "System.IO.FileInfo"))
+    End Sub
+
+    <Fact>
+    Public Sub RecipeEditorLoadsValidatesPlotsAndMakesNewRecipes()
+        Launch()
+        CurrentRecipe.PreheatStartTemp = 25
+        CurrentRecipe.PreheatData.PartTargetTemp = 150
+        CurrentRecipe.PreheatData.Time = TimeSpan.FromSeconds(95)
+        Click(main.ChgEditCmd)
+        Dim editor As XSysRecipe = OnScreen(Function() Application.OpenForms.OfType(Of XSysRecipe).Single(Function(f) f.Owner Is main))
+        Assert.Equal("1:35", editor.PreheatTimeTxt.Text)
+        Assert.Equal("150", editor.PreheatPartTCTxt.Text)
+        Enter(editor, editor.PreheatTimeTxt, "2:05")
+        Assert.Equal(TimeSpan.FromSeconds(125), CurrentRecipe.PreheatData.Time)
+        Assert.Equal("60.00", editor.PreheatRateTxt.Text)
+        Assert.Equal(5, OnScreen(Function() editor.recipePlot.Channel(0).Count))
+        Enter(editor, editor.SoakTimeTxt, "1:2:3")
+        Enter(editor, editor.FocusPosTxt, "-0.9")
+        Assert.Equal("0.000", editor.FocusPosTxt.Text)
+        Enter(editor, editor.NestPosTxt, "-0.45")
+        Assert.Equal(-0.45!, CurrentRecipe.NestZPos)
+        Assert.Equal({"Invalid entry.", "Focus Position cannot be set lower than Optics Clearance Height (-0.400)."}, said.ToArray())
+        Dim key As New KeyPressEventArgs("a"c)
+        Handle(editor, "PreheatTimeTxt_KeyPress", key)
+        Assert.True(key.Handled)
+        Click(editor.ReflowHighAirOpt)
+        Click(editor.BoardHeater2Chk)
+        OnScreen(Sub() editor.N2CheckBox.Checked = True)
+        Assert.Equal(RecipeClass.AirFlowRate.High, CurrentRecipe.ReflowData.AirFlow)
+        Assert.Equal(RecipeClass.HeatZone.Zone1 Or RecipeClass.HeatZone.Zone4, CurrentRecipe.HeatingZones)
+        Assert.True(CurrentRecipe.AuxilliaryOutputOn)
+
+        Dim template As String = Path.Combine(dir, "t.rct")
+        Chosen(template)
+        OnScreen(Sub() editor.mnuFileSaveAs.PerformClick())
+        Chosen("")
+        OnScreen(Sub() editor.mnuFileNew.PerformClick())
+        Assert.Equal("No file selected.  Create blank recipe?", said.Last())
+        Assert.Equal(TimeSpan.Zero, CurrentRecipe.PreheatData.Time)
+        Assert.Equal("0:00", editor.PreheatTimeTxt.Text)
+        Chosen(template)
+        OnScreen(Sub() editor.mnuFileNew.PerformClick())
+        Assert.Equal(TimeSpan.FromSeconds(125), CurrentRecipe.PreheatData.Time)
+        Assert.Equal("", editor.FileNameTxt.Text)
+        OnScreen(Sub() editor.mnuFileExit.PerformClick())
+        Assert.Equal("2:05", OnScreen(Function() main.FileNameTxt.Text & CurrentRecipe.PreheatData.Time.ToString("m\:ss")))
+    End Sub
+
+    <Fact>
+    Public Sub RecipeEditorSetsAndGoesToZPositionsOnceHomed()
+        Launch()
+        CurrentRecipe.PreheatZPos = 0.2!
+        CurrentRecipe.SoakZPos = -0.2!
+        Click(main.ChgEditCmd)
+        Dim editor As XSysRecipe = OnScreen(Function() Application.OpenForms.OfType(Of XSysRecipe).Single(Function(f) f.Owner Is main))
+        Click(editor.NestSetCmd)
+        Assert.Equal({"The Z-axis must be homed before proceeding."}, said.ToArray())
+        Home()
+        MoveTo(-0.45!)
+        Click(editor.NestSetCmd)
+        Click(editor.FocusSetCmd)
+        Assert.Equal(-0.45!, CurrentRecipe.NestZPos)
+        Assert.Equal("-0.450", editor.NestPosTxt.Text)
+        Assert.Equal(0!, CurrentRecipe.FocusZPos)
+        Click(editor.PreheatGoToCmd)
+        Assert.Equal("Move to position must be a negative number.", said.Last())
+        Click(editor.SoakGoToCmd)
+        Assert.True(Until(Function() Math.Abs(tplc.AxisPosition(TriPLC.AxisNumber.Axis1) + 0.2) < 0.002))
+        Assert.True(Until(Function() editor.CurZPosTxt.Text = "-0.200"))
+    End Sub
+
+    <Fact>
+    Public Sub MachineTypeBHidesTheZAxisAndVacuumSwitchParts()
+        Launch(MachineType.M)
+        Assert.False(OnScreen(Function() main.gbZAxis.Visible Or main.gbZAxisControl.Visible Or main.chkNest.Visible))
+        Click(main.ChgEditCmd)
+        Dim editor As XSysRecipe = OnScreen(Function() Application.OpenForms.OfType(Of XSysRecipe).Single(Function(f) f.Owner Is main))
+        Assert.False(OnScreen(Function() editor.ZMoveGroupBox.Visible Or editor.VacSwitchFrame.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub ManualHeatersAreClampedAndTheTopHeaterKeepsItsAir()
+        Launch()
+        Click(main.ManualActionsCmd)
+        OnScreen(Sub() main.txtBtmHeatPower.Text = "150")
+        Click(main.btnTurnOnBtmHeat)
+        Assert.Equal(100, wrd.BottomHeaterPower)
+        OnScreen(Sub() main.txtBtmHeatPower.Text = "1.2.3")
+        Click(main.btnTurnOnBtmHeat)
+        Assert.Equal("100", OnScreen(Function() main.txtBtmHeatPower.Text))
+        Assert.Equal({"Bottom heater power setting must be a numeric value between 0 and 100."}, said.ToArray())
+        OnScreen(Sub()
+                     main.radLowAir.Checked = True
+                     main.txtTopHeatSP.Text = "600"
+                 End Sub)
+        Click(main.btnTurnOnTopHeater)
+        Assert.True(wrd.Output(WRDCntl.Outputs.LowAir) And Not wrd.Output(WRDCntl.Outputs.MedAir))
+        Assert.True(Until(Function() wrd(WRDCntl.Inputs.Pressure)))
+        Click(main.btnTurnOnTopHeater)
+        Assert.Equal(550, wrd.TopHeaterSetpoint)
+        Assert.Equal("550", OnScreen(Function() main.lblTopHeaterSP.Text))
+        Click(main.chkLowAir)
+        Assert.Equal(0, wrd.TopHeaterSetpoint)
+        Assert.False(wrd.Output(WRDCntl.Outputs.LowAir))
+        Click(main.chkZone1)
+        Click(main.chkZone2)
+        Assert.Equal(1 Or 8, wrd.Zones)
+        Click(main.chkZone1)
+        Assert.Equal(8, wrd.Zones)
+    End Sub
+
+    <Fact>
+    Public Sub ManualOutputsAndTheLiveInputs()
+        Launch()
+        Click(main.chkMediumAir)
+        Assert.True(wrd.Output(WRDCntl.Outputs.MedAir))
+        Assert.True(Until(Function() OnScreen(Function() main.lblAirSensor.BackColor) = Color.Red))
+        Click(main.chkNitrogen)
+        Assert.True(wrd.Output(WRDCntl.Outputs.Auxilliary))
+        Click(main.chkVacuum)
+        Assert.True(OnScreen(Function() main.chkVacuum.Checked))
+        Assert.True(Until(Function() OnScreen(Function() main.lblVacSensor.BackColor) = Color.Red))
+        File.WriteAllText(Path.Combine(dir, "footswitch"), "")
+        Assert.True(Until(Function() Not wrd.Output(WRDCntl.Outputs.Vacuum)))
+        Assert.True(Until(Function() OnScreen(Function() main.lblVacSensor.BackColor) = Color.Transparent))
+    End Sub
+
+    <Fact>
+    Public Sub HomeHoldsTheMoveButtonsUntilTheZAxisIsHomed()
+        Launch()
+        Home()
+        Assert.True(Until(Function() OnScreen(Function() main.lblHomeSensor.BackColor) = Color.Red))
+        Assert.True(OnScreen(Function() main.radSpeedJog.Checked))
+    End Sub
+
+    <Fact>
+    Public Sub ZAxisJogsMovesAndKeepsNestAndOpticsClear()
+        Launch()
+        Click(main.chkNest)
+        Assert.Equal({"The Z-axis must be homed before proceeding."}, said.ToArray())
+        Home()
+        MoveTo(-0.8!)
+        Assert.Equal("-0.800", OnScreen(Function() main.lblCurrentZLocation.Text))
+        Click(main.chkNest)
+        Assert.True(Until(Function() tplc.Input(TriPLC.Inputs.Nest) AndAlso OnScreen(Function() main.NestSensorLbl.BackColor) = Color.Red))
+        Click(main.chkNest)
+        Assert.True(tplc.Output(TriPLC.Outputs.Nest))
+        Assert.Equal("Current Z Position is below nest clearance height.", said.Last())
+        OnScreen(Sub() main.txtMoveTo.Text = "0.3")
+        Click(main.btnMoveTo)
+        Assert.Equal("Move to position must be a negative number.", said.Last())
+        Click(main.radSpeedSlow)
+        Dim mouse As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
+        Handle(main, "btnMoveUp_MouseDown", mouse)
+        Assert.True(Until(Function() tplc.AxisPosition(TriPLC.AxisNumber.Axis1) > -0.75))
+        Handle(main, "btnMoveUp_MouseUp", mouse)
+        Assert.True(Until(Function() Not tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1)))
+    End Sub
+
+    <Fact>
+    Public Sub ThermocoupleChecksShowAndHideCurvesAndEnableGraphPlotsLive()
+        Launch(spareTC:=False)
+        Assert.False(OnScreen(Function() main.chkSpare.Visible Or main.processPlot.ChannelVisible(3)))
+        Click(main.chkPart)
+        Assert.False(OnScreen(Function() main.processPlot.ChannelVisible(0)))
+        Click(main.chkPart)
+        Assert.True(OnScreen(Function() main.processPlot.ChannelVisible(0)))
+        Dim plot As Object = GetType(ObriRen.ObriRenControl).GetProperty("mainPlot", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main.processPlot, Nothing)
+        Click(main.btnEnableGraph)
+        Assert.True(Until(Function() OnScreen(Function() plot.Channel(1).Count) >= 2))
+        Click(main.btnEnableGraph)
+        Dim count As Integer = OnScreen(Function() plot.Channel(1).Count)
+        Thread.Sleep(1500)
+        Assert.Equal(count, OnScreen(Function() plot.Channel(1).Count))
+    End Sub
+
+    <Fact>
+    Public Sub CameraViewPreviewsJogsByKeysSavesImagesAndUpdatesTheFocus()
+        Launch()
+        Home()
+        Click(main.CameraCmd)
+        Dim cam As CameraView = camView
+        Assert.True(OnScreen(Function() cam.Visible And cam.picCapturePro.Preview))
+        Dim start As Single = tplc.AxisPosition(TriPLC.AxisNumber.Axis1)
+        Handle(cam, "CameraView_KeyDown", New KeyEventArgs(Keys.Down))
+        Assert.True(Until(Function() tplc.AxisPosition(TriPLC.AxisNumber.Axis1) < start - 0.2))
+        Handle(cam, "CameraView_KeyUp", New KeyEventArgs(Keys.Down))
+        Assert.True(Until(Function() Not tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1)))
+        Click(cam.radSpeedSeek)
+        Assert.True(OnScreen(Function() main.radSpeedSeek.Checked))
+        Dim image As String = Path.Combine(dir, "part.jpg")
+        Chosen(image)
+        Click(cam.SaveImageBtn)
+        Assert.Equal({&HFF, &HD8}, File.ReadAllBytes(image).Take(2).Select(Function(b) CInt(b)).ToArray())
+        MoveTo(-0.3!)
+        Click(cam.btnUpdateRecipe)
+        Assert.Equal(-0.3!, CurrentRecipe.FocusZPos, 3)
+        Click(cam.AlignDoneBtn)
+        Assert.True(AlignDone)
+        Assert.False(OnScreen(Function() cam.Visible))
+        Assert.Empty(said)
+    End Sub
+
+    <Fact>
+    Public Sub HelpSaysWhenItHasNoIndexAndExitSavesTheConfiguration()
+        Launch()
+        OnScreen(Sub() main.mnuHelpContents.PerformClick())
+        Assert.Equal({"Unable to locate Help Index file."}, said.ToArray())
+        config.LastRecipe = "exit.rcp"
+        OnScreen(Sub() main.mnuFileExit.PerformClick())
+        Assert.True(program.Join(10000))
+        Assert.Equal("exit.rcp", MIRENOConfigSettings.Load(CONFIG_FILE).LastRecipe)
     End Sub
 End Class
