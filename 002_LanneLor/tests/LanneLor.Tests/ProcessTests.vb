@@ -91,6 +91,7 @@ Public Class ProcessTests
         Dim r As Object = Activator.CreateInstance(GetType(frmMain).Assembly.GetType("LanneLor.RecipeClass+Recipe"))
         r.PreheatTime = TimeSpan.FromSeconds(1)
         r.PreheatStartTemp = 30
+        r.ReflowTemp = 40
         r.BoardHeaterPower = 40
         r.TeachTimeInterval = 0.5
         Dim target As Integer = 45
@@ -256,6 +257,7 @@ Public Class ProcessTests
         Assert.True(temps(0) > 100 And temps(1) < temps(0), "top heater " & temps(0) & " then " & temps(1))
         Assert.Contains("Place part in nest.", prompts)
         Assert.NotEqual("", OnScreen(Function() CType(Member("lblTotalTimeElapsed"), Label).Text))
+        Assert.NotEqual("", OnScreen(Function() CType(Member("lblTimeAboveReflow"), Label).Text))
     End Sub
 
     <Fact>
