@@ -1,7 +1,8 @@
 // Stand-in for the camera capture control. It has one camera, whose frames are a plain generated
 // picture (grey gradient, cross hair, frame time) at the preview size. Connect, Preview, GrabFrame
-// and SaveFrame (FrameFile as JPEG) do their part; the other properties the designer sets are
-// kept and otherwise unused. UnlockPICCapturePro.PS_Unlock unlocks nothing.
+// and SaveFrame (FrameFile as JPEG) do their part; the control takes the preview size. The other
+// properties the designer sets are kept and otherwise unused.
+// UnlockPICCapturePro.PS_Unlock unlocks nothing.
 using System;
 using System.Drawing;
 using System.Drawing.Drawing2D;
@@ -42,8 +43,8 @@ namespace PegasusImaging.WinForms.CapturePro3
         public int NumDevices { get { return 1; } }
         public int DeviceIndex { get { return deviceIndex; } }
         public bool IsConnected { get { return deviceIndex >= 0; } }
-        public int PreviewWidth { get; set; }
-        public int PreviewHeight { get; set; }
+        public int PreviewWidth { get { return Width; } set { Width = value; } }
+        public int PreviewHeight { get { return Height; } set { Height = value; } }
         public string FrameFile { get; set; }
 
         public void Connect(int device)
