@@ -32,6 +32,7 @@ Public Class OperatorTests
         If main IsNot Nothing AndAlso Not main.IsDisposed Then main.Invoke(New MethodInvoker(AddressOf main.Close))
         If program IsNot Nothing Then program.Join(10000)
         Devices("stop.sh")
+        Directory.Delete(dir, True)
     End Sub
 
     Private Sub Devices(ByVal script As String)
@@ -166,7 +167,7 @@ Public Class OperatorTests
     Private Sub MoveTo(ByVal position As Single)
         OnScreen(Sub() main.txtMoveTo.Text = position.ToString())
         Click(main.btnMoveTo)
-        Assert.True(Until(Function() Math.Abs(tplc.AxisPosition(TriPLC.AxisNumber.Axis1) - position) < 0.002 AndAlso Not tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1)))
+        Assert.True(Until(Function() Math.Abs(tplc.AxisPosition(TriPLC.AxisNumber.Axis1) - position) < 0.0001 AndAlso Not tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1)))
     End Sub
 
     <Fact>
