@@ -108,17 +108,22 @@ Public Class ProcessTests
         [Global]("CurrentRecipe") = r
 
         Dim shown As New ManualResetEvent(False)
+        Dim failure As String = ""
         program = New Thread(Sub()
-                                 main = New frmMain
-                                 AddHandler main.Shown, Sub() shown.Set()
-                                 Application.Run(main)
+                                 Try
+                                     main = New frmMain
+                                     AddHandler main.Shown, Sub() shown.Set()
+                                     Application.Run(main)
+                                 Catch ex As Exception
+                                     failure = ex.ToString()
+                                 End Try
                              End Sub)
         program.SetApartmentState(ApartmentState.STA)
         program.Start()
         operatorThread = New Thread(AddressOf PlayOperator)
         operatorThread.IsBackground = True
         operatorThread.Start()
-        Assert.True(shown.WaitOne(20000), "the main window did not show")
+        Assert.True(shown.WaitOne(20000), "the main window did not show " & failure)
         [Global]("CurrentRecipeFile") = Path.Combine(dir, "teach.rcp")
         Assert.True(SpinUntil(Function() CType([Global]("wrd"), WRDCntl).Thermocouple(1) > 0, 5), "no thermocouple reading")
 
