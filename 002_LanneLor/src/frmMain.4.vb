@@ -325,6 +325,7 @@ Partial Public Class frmMain
 			iBotHeat = 0
 			iTopHeat = 0
 		Else
+			iTopCount = CurrentRecipe.TopHeatTeachData.Count
 			If iTopCount > 20 Then
 				Dim ans As MsgBoxResult = MsgBox("Overwrite old teach data?", MsgBoxStyle.YesNo)
 

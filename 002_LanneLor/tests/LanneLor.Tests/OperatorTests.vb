@@ -24,22 +24,15 @@ Public Class OperatorTests
     Private closed As Form
 
     Public Sub New()
-        Devices("start.sh")
+        Devices("start.sh", dir)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         closing = True
         If main IsNot Nothing AndAlso Not main.IsDisposed Then main.Invoke(New MethodInvoker(AddressOf main.Close))
         If program IsNot Nothing Then program.Join(10000)
-        Devices("stop.sh")
+        Devices("stop.sh", dir)
         Directory.Delete(dir, True)
-    End Sub
-
-    Private Sub Devices(ByVal script As String)
-        Dim info As New ProcessStartInfo("/bin/sh", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "devices", script) & """ """ & dir & """")
-        info.UseShellExecute = False
-        Dim p As Process = Process.Start(info)
-        Assert.True(p.WaitForExit(10000) AndAlso p.ExitCode = 0, script & " failed")
     End Sub
 
     Private Shared Function Hash(ByVal password As String) As String

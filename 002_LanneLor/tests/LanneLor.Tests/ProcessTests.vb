@@ -24,7 +24,7 @@ Public Class ProcessTests
     Private alignButton As String = "AlignDoneBtn"
 
     Public Sub New()
-        Devices("start.sh")
+        Devices("start.sh", dir)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -33,15 +33,8 @@ Public Class ProcessTests
             main.Invoke(New MethodInvoker(AddressOf main.Close))
             program.Join(10000)
         End If
-        Devices("stop.sh")
+        Devices("stop.sh", dir)
         Directory.Delete(dir, True)
-    End Sub
-
-    Private Sub Devices(ByVal script As String)
-        Dim info As New ProcessStartInfo("/bin/sh", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "devices", script) & """ """ & dir & """")
-        info.UseShellExecute = False
-        Dim p As Process = Process.Start(info)
-        Assert.True(p.WaitForExit(10000) AndAlso p.ExitCode = 0, script & " failed")
     End Sub
 
     Private Property [Global](ByVal name As String) As Object

@@ -15,21 +15,14 @@ Public Class SerialTests
     Private tplc As TriPLC
 
     Public Sub New()
-        Devices("start.sh")
+        Devices("start.sh", dir)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If wrd IsNot Nothing Then wrd.Disconnect() : wrd.Dispose()
         If tplc IsNot Nothing Then tplc.Disconnect() : tplc.Dispose()
-        Devices("stop.sh")
+        Devices("stop.sh", dir)
         Directory.Delete(dir, True)
-    End Sub
-
-    Private Sub Devices(ByVal script As String)
-        Dim info As New ProcessStartInfo("/bin/sh", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "devices", script) & """ """ & dir & """")
-        info.UseShellExecute = False
-        Dim p As Process = Process.Start(info)
-        Assert.True(p.WaitForExit(10000) AndAlso p.ExitCode = 0, script & " failed")
     End Sub
 
     Private Sub Note(ByVal text As String)

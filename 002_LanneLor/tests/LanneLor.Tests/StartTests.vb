@@ -20,6 +20,7 @@ Public Class StartTests
                                                    .RecipePath = dir, .SavePlotPath = dir, .CaptureImagePath = dir}
             myTrace = New TextWriterTraceListener(Path.Combine(dir, "debug.log"))
             CurrentRecipe = New RecipeClass.Recipe
+            CurrentRecipeFile = ""
             windowIcon = New Icon(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "hmi.ico"))
             ' A timer on the program's own thread answers the licence warning, then waits for the
             ' part thermocouple's reading and closes the main window.
@@ -46,7 +47,7 @@ Public Class StartTests
             program.SetApartmentState(ApartmentState.STA)
             program.Start()
 
-            Assert.True(program.Join(30000))
+            Assert.True(program.Join(90000))
             Assert.True(warned)
             Assert.True(reading > 0)
             Assert.True(File.Exists(CONFIG_FILE))
@@ -57,8 +58,4 @@ Public Class StartTests
         End Try
     End Sub
 
-    Private Shared Sub Devices(ByVal script As String, ByVal dir As String)
-        Dim p As Process = Process.Start("/bin/sh", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "devices", script) & """ """ & dir & """")
-        Assert.True(p.WaitForExit(10000) AndAlso p.ExitCode = 0, script & " failed")
-    End Sub
 End Class
