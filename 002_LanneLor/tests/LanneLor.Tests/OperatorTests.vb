@@ -33,6 +33,8 @@ Public Class OperatorTests
         If program IsNot Nothing Then program.Join(10000)
         Devices("stop.sh", dir)
         Directory.Delete(dir, True)
+        ' Closing the main window saved the configuration beside the test host.
+        File.Delete(CONFIG_FILE)
     End Sub
 
     Private Shared Function Hash(ByVal password As String) As String

@@ -35,6 +35,8 @@ Public Class ProcessTests
         End If
         Devices("stop.sh", dir)
         Directory.Delete(dir, True)
+        ' Closing the main window saved the configuration beside the test host.
+        File.Delete(CONFIG_FILE)
     End Sub
 
     Private Property [Global](ByVal name As String) As Object
