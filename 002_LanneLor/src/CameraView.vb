@@ -51,6 +51,7 @@ Public Class CameraView
             grpZAxis.Visible = True
         Else
             grpZAxis.Visible = False
+            btnUpdateRecipe.Visible = False
         End If
     End Sub
 
@@ -191,6 +192,8 @@ Public Class CameraView
     ''' KeyPreview is on, so the form sees arrow keys before the focused control does.
     ''' </summary>
     Private Sub CameraView_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        ' The keys jog only where the Z axis is shown (see CameraView_Load).
+        If config.MType <> MachineType.A Then Exit Sub
         If Not keyIsDown Then
             Select Case e.KeyCode
                 Case Keys.Up
@@ -210,6 +213,7 @@ Public Class CameraView
 
     Private Sub CameraView_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' Releasing either arrow stops the axis, whichever arrow started it.
+        If config.MType <> MachineType.A Then Exit Sub
         Select Case e.KeyCode
             Case Keys.Down
                 keyIsDown = False

@@ -54,6 +54,8 @@ Module Module1
             Return
         End If
 
+        AddHandler AppDomain.CurrentDomain.UnhandledException, AddressOf DefaultHandler
+
         ' FileMode.Create truncates the log on every start, and the listener is only flushed after
         ' Application.Run returns.
         Dim strmTrace As New IO.FileStream("c:\debug.log", IO.FileMode.Create)

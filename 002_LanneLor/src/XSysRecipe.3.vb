@@ -93,6 +93,7 @@ Partial Public Class XSysRecipe
                         CurrentRecipe = New RecipeClass.Recipe
                         CurrentRecipeFile = ""
                         LoadRecipe(CurrentRecipe)
+                        PlotRecipe()
                         ReCalcHeatingRates()
                     End If
                 End If
@@ -151,7 +152,7 @@ Partial Public Class XSysRecipe
         Dim myFileStream As IO.FileStream
         Dim b As Runtime.Serialization.Formatters.Soap.SoapFormatter
 
-        Me.Validate()
+        Me.ValidateChildren()
 
         If CurrentRecipeFile = "" Then
 
@@ -181,6 +182,7 @@ Partial Public Class XSysRecipe
                 MsgBox("Error while saving file: " & ex.Message)
                 Exit Sub
             End Try
+            FileNameTxt.Text = IO.Path.GetFileNameWithoutExtension(CurrentRecipeFile)
         End If
     End Sub
 
@@ -191,7 +193,7 @@ Partial Public Class XSysRecipe
         Dim e As MsgBoxResult
         Dim b As Runtime.Serialization.Formatters.Soap.SoapFormatter
 
-        Me.Validate()
+        Me.ValidateChildren()
 
         With saveRecipeDialog
             .Title = "Save Recipe As"

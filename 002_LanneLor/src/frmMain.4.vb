@@ -67,9 +67,6 @@ Partial Public Class frmMain
 
 			tplc(TriPLC.AxisNumber.Axis1) = config.ZAxisCpi
 
-			' Initialize the current Z-Axis position indicator
-			lblCurrentZLocation.Text = Format(CSng(tplc.AxisPosition(TriPLC.AxisNumber.Axis1)), "F3")
-
 			' Initialize the static inputs of the PLC
 			If tplc.Input(TriPLC.Inputs.Optics) Then
 				PrismSensorLbl.BackColor = Color.Red
@@ -117,6 +114,10 @@ Partial Public Class frmMain
 			AddHandler tplc.VacuumSwitchChanged, AddressOf VacuumSwitchChanged
 			AddHandler tplc.OutputChanged, AddressOf tplcOutputChanged
 			AddHandler speedNotifier.SpeedChanged, AddressOf tplcAxisSpeedChanged
+
+			' Initialize the current Z-Axis position indicator once UpdatePosition is added, so a
+			' first reading that arrives in between is not lost
+			lblCurrentZLocation.Text = Format(CSng(tplc.AxisPosition(TriPLC.AxisNumber.Axis1)), "F3")
 
 			If tplc.Version > 0 Then
 				If config.AnalogVacuumSwitch Then

@@ -534,12 +534,12 @@ Partial Public Class frmMain
             processStartTime = Now.Ticks
 
             'Pick the part up from the nest
-            tplc.Output(TriPLC.Outputs.Optics) = True
+            tplc.Output(TriPLC.Outputs.Optics) = False
             MoveZAxis(CurrentRecipe.NestZPos)
-            tplc.Output(TriPLC.Outputs.Nest) = False
+            tplc.Output(TriPLC.Outputs.Nest) = True
             MessageBox.Show("Place part in nest.")
             If Not PickPart() Then Exit Sub
-            tplc.Output(TriPLC.Outputs.Nest) = True
+            tplc.Output(TriPLC.Outputs.Nest) = False
 
             If Not AlignPart() Then Exit Sub
 
@@ -606,8 +606,8 @@ Partial Public Class frmMain
         Try
             processStartTime = Now.Ticks
 
-            tplc.Output(TriPLC.Outputs.Nest) = True
-            tplc.Output(TriPLC.Outputs.Optics) = True
+            tplc.Output(TriPLC.Outputs.Nest) = False
+            tplc.Output(TriPLC.Outputs.Optics) = False
 
             If Not AlignPart() Then Exit Sub
 
@@ -659,7 +659,7 @@ Partial Public Class frmMain
 
             'Place the part in the nest
             MoveZAxis(CurrentRecipe.NestZPos)
-            tplc.Output(TriPLC.Outputs.Nest) = False
+            tplc.Output(TriPLC.Outputs.Nest) = True
             MoveZAxis(CurrentRecipe.NestPlaceZ)
             wrd.Output(WRDCntl.Outputs.Vacuum) = False
 
@@ -678,7 +678,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    'Waits until the nest and optics are clear of the target (outputs on), then moves the Z axis and waits for the move to end
+    'Waits until the nest and optics are clear of the target (outputs off), then moves the Z axis and waits for the move to end
     Private Sub MoveZAxis(ByVal Position As Single)
         Do While Not CheckPosition(Position)
             Thread.Sleep(100)
@@ -708,7 +708,7 @@ Partial Public Class frmMain
     'Aligns the part at the focus position through the optics; Cancel on the camera view stops the cycle
     Private Function AlignPart() As Boolean
         MoveZAxis(CurrentRecipe.FocusZPos)
-        tplc.Output(TriPLC.Outputs.Optics) = False
+        tplc.Output(TriPLC.Outputs.Optics) = True
 
         If config.CameraAvailable Then
             AlignDone = False
@@ -721,7 +721,7 @@ Partial Public Class frmMain
             AlignDone = True
         End If
 
-        tplc.Output(TriPLC.Outputs.Optics) = True
+        tplc.Output(TriPLC.Outputs.Optics) = False
         If Not AlignDone Then BeginInvoke(New EventHandler(AddressOf StopCmd_Click), New Object() {StopCmd, EventArgs.Empty})
         Return AlignDone
     End Function

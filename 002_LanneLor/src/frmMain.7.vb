@@ -206,6 +206,8 @@ Partial Public Class frmMain
                 wrd.Output(WRDCntl.Outputs.LowAir) = True
                 wrd.Output(WRDCntl.Outputs.MedAir) = True
             End If
+            ' As in SetAirFlowRate, the setpoint is taken only once the pressure switch reads the air.
+            Threading.SpinWait.SpinUntil(Function() wrd(WRDCntl.Inputs.Pressure), 2000)
             wrd.TopHeaterSetpoint = topHeatSP
             ' Shows the clamped value, not the typed text. For example, 600 shows as 550.
             lblTopHeaterSP.Text = topHeatSP.ToString

@@ -94,7 +94,8 @@ class Axis:
         self.rx = b""
 
     def inputs(self):                   # home, crash, nest, optics, vacuum
-        nest, optics = self.outputs >> 3 & 1, self.outputs >> 2 & 1
+        # each sensor reads True while its output is off (nest or optics out, clear of the head)
+        nest, optics = 1 - (self.outputs >> 3 & 1), 1 - (self.outputs >> 2 & 1)
         return (self.pos <= 0) | nest << 2 | optics << 3 | self.station.out[2] << 4
 
     def status(self):                   # busy, error, vacuum detect, homed, homing

@@ -327,12 +327,33 @@ Public Class OperatorTests
         Assert.Equal("No file selected.  Create blank recipe?", said.Last())
         Assert.Equal(TimeSpan.Zero, CurrentRecipe.PreheatData.Time)
         Assert.Equal("0:00", editor.PreheatTimeTxt.Text)
+        Assert.Equal(-1.0, OnScreen(Function()
+                                        Dim y As Double = -1
+                                        editor.recipePlot.Channel(0).GetYInterpolated(1, y)
+                                        Return y
+                                    End Function))
         Chosen(template)
         OnScreen(Sub() editor.mnuFileNew.PerformClick())
         Assert.Equal(TimeSpan.FromSeconds(125), CurrentRecipe.PreheatData.Time)
         Assert.Equal("", editor.FileNameTxt.Text)
         OnScreen(Sub() editor.mnuFileExit.PerformClick())
         Assert.Equal("2:05", OnScreen(Function() main.FileNameTxt.Text & CurrentRecipe.PreheatData.Time.ToString("m\:ss")))
+    End Sub
+
+    <Fact>
+    Public Sub RecipeEditorSavesTheValueBeingTypedAndShowsTheNewFileName()
+        Launch()
+        Click(main.ChgEditCmd)
+        Dim editor As XSysRecipe = OnScreen(Function() Application.OpenForms.OfType(Of XSysRecipe).Single(Function(f) f.Owner Is main))
+        OnScreen(Sub()
+                     editor.CoolTimeTxt.Focus()
+                     editor.CoolTimeTxt.Text = "2:15"
+                 End Sub)
+        Dim saved As String = Path.Combine(dir, "typed.rcp")
+        Chosen(saved)
+        OnScreen(Sub() editor.mnuFileSave.PerformClick())
+        Assert.Equal("typed", OnScreen(Function() editor.FileNameTxt.Text))
+        Assert.Contains(">PT2M15", File.ReadAllText(saved))
     End Sub
 
     <Fact>
@@ -384,8 +405,6 @@ Public Class OperatorTests
                  End Sub)
         Click(main.btnTurnOnTopHeater)
         Assert.True(wrd.Output(WRDCntl.Outputs.LowAir) And Not wrd.Output(WRDCntl.Outputs.MedAir))
-        Assert.True(Until(Function() wrd(WRDCntl.Inputs.Pressure)))
-        Click(main.btnTurnOnTopHeater)
         Assert.Equal(550, wrd.TopHeaterSetpoint)
         Assert.Equal("550", OnScreen(Function() main.lblTopHeaterSP.Text))
         Click(main.chkLowAir)
@@ -425,15 +444,17 @@ Public Class OperatorTests
     <Fact>
     Public Sub ZAxisJogsMovesAndKeepsNestAndOpticsClear()
         Launch()
+        Assert.True(Until(Function() OnScreen(Function() main.NestSensorLbl.BackColor = Color.Red And main.PrismSensorLbl.BackColor = Color.Red)))
         Click(main.chkNest)
         Assert.Equal({"The Z-axis must be homed before proceeding."}, said.ToArray())
         Home()
+        Click(main.chkNest)
+        Assert.True(Until(Function() Not tplc.Input(TriPLC.Inputs.Nest) AndAlso OnScreen(Function() main.NestSensorLbl.BackColor) = Color.Transparent))
         MoveTo(-0.8!)
+        Assert.False(tplc.Output(TriPLC.Outputs.Nest))
         Assert.Equal("-0.800", OnScreen(Function() main.lblCurrentZLocation.Text))
         Click(main.chkNest)
-        Assert.True(Until(Function() tplc.Input(TriPLC.Inputs.Nest) AndAlso OnScreen(Function() main.NestSensorLbl.BackColor) = Color.Red))
-        Click(main.chkNest)
-        Assert.True(tplc.Output(TriPLC.Outputs.Nest))
+        Assert.False(tplc.Output(TriPLC.Outputs.Nest))
         Assert.Equal("Current Z Position is below nest clearance height.", said.Last())
         OnScreen(Sub() main.txtMoveTo.Text = "0.3")
         Click(main.btnMoveTo)
@@ -488,6 +509,16 @@ Public Class OperatorTests
         Assert.True(AlignDone)
         Assert.False(OnScreen(Function() cam.Visible))
         Assert.Empty(said)
+    End Sub
+
+    <Fact>
+    Public Sub CameraViewOnMachineTypeMTakesTheUpKeyAndStaysOpen()
+        Launch(MachineType.M)
+        Click(main.CameraCmd)
+        Dim cam As CameraView = camView
+        Handle(cam, "CameraView_KeyDown", New KeyEventArgs(Keys.Up))
+        Handle(cam, "CameraView_KeyUp", New KeyEventArgs(Keys.Up))
+        Assert.True(OnScreen(Function() cam.Visible And Not cam.btnUpdateRecipe.Visible))
     End Sub
 
     <Fact>

@@ -225,7 +225,7 @@ Public Class ProcessTests
         Assert.True(File.Exists(Path.Combine(dir, "teach.rcp")) And File.Exists(Path.Combine(dir, "teach.obriren")))
         Dim tplc As TriPLC = CType([Global]("tplc"), TriPLC)
         Assert.Equal(-0.35, tplc.AxisPosition(TriPLC.AxisNumber.Axis1), 2)
-        Assert.False(tplc.Output(TriPLC.Outputs.Nest))
+        Assert.True(tplc.Output(TriPLC.Outputs.Nest))
     End Sub
 
     <Fact>

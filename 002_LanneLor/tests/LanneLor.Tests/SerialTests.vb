@@ -120,11 +120,13 @@ Public Class SerialTests
     <Fact>
     Public Sub AxisOutputsMoveTheirSensors()
         ConnectTplc()
+        Assert.True(Saw("in Nest True"))
+        Assert.True(Saw("in Optics True"))
         tplc.Output(TriPLC.Outputs.Nest) = True
         Assert.True(Saw("out Nest True"))
-        Assert.True(Saw("in Nest True"))
+        Assert.True(Saw("in Nest False"))
         tplc.Output(TriPLC.Outputs.Optics) = True
-        Assert.True(Saw("in Optics True"))
+        Assert.True(Saw("in Optics False"))
     End Sub
 
     <Theory>
