@@ -55,6 +55,9 @@ Module Module1
         End If
 
         AddHandler AppDomain.CurrentDomain.UnhandledException, AddressOf DefaultHandler
+        ' Errors in the window's own events go to Application.ThreadException instead (under Mono,
+        ' with no handler there, the program ends without a word).
+        AddHandler Application.ThreadException, Sub(sender, e) DefaultHandler(sender, New UnhandledExceptionEventArgs(e.Exception, False))
 
         ' FileMode.Create truncates the log on every start, and the listener is only flushed after
         ' Application.Run returns.
