@@ -59,9 +59,9 @@ Friend Class MeasureTool
                 ' view. The end label uses 30 pixels so the two time labels do not overlap.
                 .Y = plot.DataView(0).PixelsYToPositionPercent(plot.DataView(0).PositionPercentToPixelsY(0.0 / 100) - 10)
                 .Layer = 101
-                ' Shows minutes and seconds of the OLE date and drops the hours. For example,
-                ' 0.000694444 days is one minute and reads "1:00".
-                .Text = String.Format("{0:m:ss}", Date.FromOADate(.X))
+                ' Shows the minutes and seconds of the OLE date, hours counted in the minutes. For
+                ' example, 0.000694444 days is one minute and reads "1:00", and 65 minutes "65:00".
+                .Text = String.Format("{0}:{1:ss}", Int(TimeSpan.FromDays(.X).TotalMinutes), TimeSpan.FromDays(.X))
                 .BrushColor = mColor
                 .PenColor = .BrushColor
                 .PenWidth = 3
@@ -125,7 +125,7 @@ Friend Class MeasureTool
                 .X = XEnd.X
                 .Y = plot.DataView(0).PixelsYToPositionPercent(plot.DataView(0).PositionPercentToPixelsY(0.0 / 100) - 30)
                 .Layer = 101
-                .Text = String.Format("{0:m:ss}", Date.FromOADate(.X))
+                .Text = String.Format("{0}:{1:ss}", Int(TimeSpan.FromDays(.X).TotalMinutes), TimeSpan.FromDays(.X))
                 .BrushColor = mColor
                 .PenColor = .BrushColor
                 .PenWidth = 3
@@ -217,7 +217,7 @@ Friend Class MeasureTool
         plot.Channel(selectedChannel).GetYInterpolated(XStart.X, XStart.Y2)
 
         XStartLabel.X = mouseX
-        XStartLabel.Text = String.Format("{0:m:ss}", Date.FromOADate(mouseX))
+        XStartLabel.Text = String.Format("{0}:{1:ss}", Int(TimeSpan.FromDays(mouseX).TotalMinutes), TimeSpan.FromDays(mouseX))
 
         YStart.X2 = mouseX
         YStart.Y = XStart.Y2
@@ -236,7 +236,7 @@ Friend Class MeasureTool
         plot.Channel(selectedChannel).GetYInterpolated(XEnd.X, XEnd.Y2)
 
         XEndLabel.X = mouseX
-        XEndLabel.Text = String.Format("{0:m:ss}", Date.FromOADate(mouseX))
+        XEndLabel.Text = String.Format("{0}:{1:ss}", Int(TimeSpan.FromDays(mouseX).TotalMinutes), TimeSpan.FromDays(mouseX))
 
         YEnd.X2 = mouseX
         YEnd.Y = XEnd.Y2
@@ -265,7 +265,9 @@ Friend Class MeasureTool
             YEnd.Y = YStart.Y
             YEnd.Y2 = YStart.Y2
             XEndLabel.X = XStartLabel.X
+            XEndLabel.Text = XStartLabel.Text
             YEndLabel.Y = YStartLabel.Y
+            YEndLabel.Text = YStartLabel.Text
 
             XEnd.Visible = True
             YEnd.Visible = True
@@ -313,9 +315,10 @@ Friend Class MeasureTool
         YEndLabel.PenColor = curColor
         YEndLabel.BrushColor = curColor
 
+        XStart.Y = plot.GetYAxisByName(plot.Channel(selectedChannel).YAxisName).PercentToPosition(0.0 / 100)
         plot.Channel(selectedChannel).GetYInterpolated(XStart.X, XStart.Y2)
         XStartLabel.X = XStart.X
-        XStartLabel.Text = String.Format("{0:m:ss}", Date.FromOADate(XStart.X))
+        XStartLabel.Text = String.Format("{0}:{1:ss}", Int(TimeSpan.FromDays(XStart.X).TotalMinutes), TimeSpan.FromDays(XStart.X))
 
         YStart.X2 = XStart.X
         YStart.Y = XStart.Y2
@@ -324,9 +327,10 @@ Friend Class MeasureTool
         YStartLabel.Y = YStart.Y
         YStartLabel.Text = String.Format("{0:0}", YStart.Y)
 
+        XEnd.Y = XStart.Y
         plot.Channel(selectedChannel).GetYInterpolated(XEnd.X, XEnd.Y2)
         XEndLabel.X = XEnd.X
-        XEndLabel.Text = String.Format("{0:m:ss}", Date.FromOADate(XEnd.X))
+        XEndLabel.Text = String.Format("{0}:{1:ss}", Int(TimeSpan.FromDays(XEnd.X).TotalMinutes), TimeSpan.FromDays(XEnd.X))
 
         YEnd.X2 = XEnd.X
         YEnd.Y = XEnd.Y2

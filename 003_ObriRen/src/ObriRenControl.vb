@@ -316,6 +316,7 @@ Public Class ObriRenControl
         For i = 0 To Me.mainPlot.ChannelCount - 1
             ' The plot takes colours as UInt32. ToOle returns Black and LightGray as non-negative
             ' values, so the conversion does not overflow.
+            If i > 3 Then savedColors.Add(Me.mainPlot.Channel(i).Color, "Channel_" & i.ToString & "Color")
             Me.mainPlot.Channel(i).Color = System.Convert.ToUInt32(System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.Black))
             Me.mainPlot.Channel(i).MarkersVisible = True
             For j = 0 To Me.mainPlot.Channel(i).Count - 1
@@ -364,6 +365,7 @@ Public Class ObriRenControl
 
         Me.SetMarkersBlackAndWhite(False)
         For i = 0 To Me.mainPlot.ChannelCount - 1
+            If i > 3 Then Me.mainPlot.Channel(i).Color = savedColors.Item("Channel_" & i.ToString & "Color")
             Me.mainPlot.Channel(i).MarkersVisible = False
             For j = 0 To Me.mainPlot.Channel(i).Count - 1
                 If (j Mod 30) = 0 Then Me.mainPlot.Channel(i).DataMarkerShow(j) = False

@@ -9,6 +9,7 @@ Friend Class SlopeTool
   ''' a distinct suffix for the name lookups in Delete.
   ''' </summary>
   Private Shared index As Integer
+  Private myIndex As Integer
   Private plot As AxiPlotLibrary.AxiPlotX
   Private scale_x, scale_y As Double
   Private Line As iPlotAnnotationX
@@ -34,6 +35,7 @@ Friend Class SlopeTool
   Public Sub New(ByRef PlotView As AxiPlotLibrary.AxiPlotX)
     ' This must happen before the names below are built.
     SlopeTool.index += 1
+    myIndex = index
     plot = PlotView
 
     'Create the red slope line
@@ -368,7 +370,7 @@ Friend Class SlopeTool
 
   Public ReadOnly Property Name As String
     Get
-      Return "SlopeTool" & index.ToString
+      Return "SlopeTool" & myIndex.ToString
     End Get
   End Property
 

@@ -15,6 +15,7 @@ Class TargetTempTimeMarker
     ''' names stay unique on the plot. Delete depends on that uniqueness.
     ''' </summary>
     Private Shared id As Integer
+    Private myId As Integer
     Private plot As AxiPlotLibrary.AxiPlotX
     Private TimeMarker As iPlotLibrary.iPlotAnnotationX
     Private TempMarker As iPlotLibrary.iPlotAnnotationX
@@ -29,12 +30,13 @@ Class TargetTempTimeMarker
         ' with an OverflowException, so MarkerColor must be an RGB color.
         mColor = Convert.ToUInt32(System.Drawing.ColorTranslator.ToOle(MarkerColor))
         id += 1
+        myId = id
         
         Dim index As Integer = plot.AddAnnotation()
         TimeMarker = plot.Annotation(index)
         With TimeMarker
             .Name = "TargetTempTimeX" & id.ToString()
-            .Style = iPlotLibrary.TxiPlotAnnotationStyle.iptasVerticalLine
+            .Style = iPlotLibrary.TxiPlotAnnotationStyle.iptasSeries
             .Reference = iPlotLibrary.TxiPlotReferenceType.iprtChannelY
             .ChannelName = plot.Channel(Channel).Name
             .X = Time
@@ -59,8 +61,8 @@ Class TargetTempTimeMarker
             .Y = plot.DataView(0).PixelsYToPositionPercent(plot.DataView(0).PositionPercentToPixelsY(0) - 10)
             .Layer = 101
             ' X is read as an OLE date in days. For example, 0.00125 days is 108 s and shows as
-            ' "1:48". Hours are not shown, so 65 minutes displays as "5:00".
-            .Text = LabelText + " " + String.Format("{0:m:ss}", DateTime.FromOADate(.X))
+            ' "1:48". Hours count in the minutes, so 65 minutes displays as "65:00".
+            .Text = LabelText + " " + String.Format("{0}:{1:ss}", Int(TimeSpan.FromDays(.X).TotalMinutes), TimeSpan.FromDays(.X))
             .BrushColor = mColor
             .PenColor = .BrushColor
             .PenWidth = 3
@@ -109,7 +111,7 @@ Class TargetTempTimeMarker
 
     ReadOnly Property Name() As String
         Get
-            Return "TargetTempTime" & id.ToString()
+            Return "TargetTempTime" & myId.ToString()
         End Get
     End Property
 

@@ -82,7 +82,7 @@ Friend Class DataCursor
 			.X = plot.DataView(0).PixelsXToPositionPercent(plot.DataView(0).PositionPercentToPixelsX(0) + 10)
 			.Y = 50
 			.Layer = 102
-			.Text = String.Format("{0:0.00}", X.Y)
+			.Text = String.Format("{0:0.00}", Y.Y)
 			.BrushColor = plot.YAxis(0).LabelsFontColor
 			.PenColor = .BrushColor
 			.PenWidth = 3
@@ -140,9 +140,9 @@ Friend Class DataCursor
 		X.X = plot.DataView(0).PixelsXToPositionPercent(e.x)
 		Y.Y = plot.DataView(0).PixelsYToPositionPercent(e.y)
 		XLabel.X = X.X
-		' The axis value is read as an OLE date and only minutes and seconds are shown. For
-		' example, 0.001 days (86.4 s) gives "1:26", and hours are dropped.
-		XLabel.Text = String.Format("{0:m:ss}", DateTime.FromOADate(plot.XAxis(0).PixelsToPosition(e.x)))
+		' The axis value is read as an OLE date and shown as minutes and seconds. For example,
+		' 0.001 days (86.4 s) gives "1:26", and hours count in the minutes ("65:00").
+		XLabel.Text = String.Format("{0}:{1:ss}", Int(TimeSpan.FromDays(plot.XAxis(0).PixelsToPosition(e.x)).TotalMinutes), TimeSpan.FromDays(plot.XAxis(0).PixelsToPosition(e.x)))
 		YLabel.Y = Y.Y
 		' The value is rounded to a whole number, for example 12.6 gives "13".
 		YLabel.Text = String.Format("{0:0}", plot.YAxis(selectedAxis).PixelsToPosition(e.y))

@@ -140,6 +140,12 @@ Public Class ObriRenControlTests
     End Sub
 
     <Fact>
+    Public Sub TimeMarkerReachedAfterAnHourLabelsTheWholeTime()
+        Dim id = processPlot.AddTargetTempTimeMarker(180, 3690 * ONE_SECOND, 0, "SK", Color.White).Substring("TargetTempTime".Length)
+        Assert.Equal("SK 61:30", Ann("TargetTempTimeXLabel" & id).Text)
+    End Sub
+
+    <Fact>
     Public Sub OnlyTheRightButtonOnTheDataViewOpensTheMenu()
         Assert.False(PressAndPick(1, Nothing))
         Assert.True(PressAndPick(2, Nothing))
