@@ -226,7 +226,7 @@ Public Class CameraView
 
     ''' <summary>
     ''' Returning False for the arrows keeps them from moving focus between controls, so they reach
-    ''' KeyDown and KeyUp.
+    ''' KeyDown and KeyUp. Other keys, such as Tab, Enter and Escape, keep the form's handling.
     ''' </summary>
     Protected Overrides Function ProcessDialogKey(ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Select Case keyData
@@ -235,6 +235,7 @@ Public Class CameraView
             Case Keys.Down
                 Return False
         End Select
+        Return MyBase.ProcessDialogKey(keyData)
     End Function
 
     ''' <summary>

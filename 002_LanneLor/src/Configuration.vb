@@ -225,13 +225,19 @@ Partial Public Class Configuration
                 .Filter = "Config Files (*.config)|*.config|All Files (*.*)|*.*"
                 .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
                 If (.ShowDialog() = DialogResult.OK) Then
-                    ' The settings file is deleted before the backup is loaded. If Load fails,
-                    ' CONFIG_FILE stays absent until the next Save.
+                    ' The settings file is replaced only once the backup has loaded; Load returns
+                    ' Nothing for a file it cannot read.
+                    Dim restored As MIRENOConfigSettings = MIRENOConfigSettings.Load(.FileName)
+                    If restored Is Nothing Then
+                        MessageBox.Show("Unable to restore the configuration from " & .FileName & ".", "Restore Configuration", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
                     File.Delete(CONFIG_FILE)
-                    config = MIRENOConfigSettings.Load(.FileName)
+                    config = restored
                     config.Save(CONFIG_FILE)
-                    ' config in memory is replaced, but the fields of this dialog still show the
-                    ' earlier values.
+                    ' config in memory is replaced, and OK now saves it again, but the fields of
+                    ' this dialog still show the earlier values.
+                    configEdit = config
                     MessageBox.Show("You must restart the software before these settings will take effect.", "Restart the Software", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
             End With

@@ -67,6 +67,8 @@ Module Module1
 
         ' Config must be loaded before the folder checks below, which take their paths from it.
         config = MIRENOConfigSettings.Load(CONFIG_FILE)
+        ' A settings file that cannot be read gives the defaults, as a missing one does.
+        If config Is Nothing Then config = New MIRENOConfigSettings
 
         ' make sure the required folders exist
         If Not Directory.Exists(config.SavePlotPath) Then

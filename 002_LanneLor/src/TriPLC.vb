@@ -185,12 +185,13 @@ Public Class TriPLC
         Try
             If Axis = AxisNumber.Axis1 Then cmd = "Wb042CFF"
 
-            Dim Resp As String = SendCommand(cmd)
+            ' Only axis 1 has this first command.
+            Dim Resp As String = If(cmd Is Nothing, "", SendCommand(cmd))
             ' Cleared by UpdateStatus when the controller's homing bit drops (version 3 and up).
             waitingForHome(Axis - 1) = True
 
             ' no homed flag from PLC version 1 or 2
-            If mVersion < 3 Then axisHomed(0) = True
+            If mVersion < 3 Then axisHomed(Axis - 1) = True
 
             If Axis = AxisNumber.Axis1 Then
                 cmd = "Wb0400FF"
@@ -253,8 +254,9 @@ Public Class TriPLC
             End If
             Dim Resp As String = SendCommand(cmd)
 
+            ' The move is not started toward a target that was not written.
             If Resp <> "WVI" Then
-                ' error
+                Exit Sub
             End If
 
             ' The target register is written first, and this relay then starts the move toward it.
@@ -438,7 +440,7 @@ Public Class TriPLC
             Dim Resp As String = SendCommand(cmd)
 
             If Resp <> "WVI" Then
-                ' error
+                Exit Sub
             End If
 
             If Axis = AxisNumber.Axis1 Then
@@ -640,7 +642,7 @@ Public Class TriPLC
                     rawBuffer(0) = Convert.ToByte(Right(Resp, 2), 16)
                     bankTemp = New BitArray(rawBuffer)
 
-                    AxisIsBusy(AxisNumber.Axis1) = bankTemp(MoveDoneRelayIndex)
+                    AxisIsBusy(AxisNumber.Axis1) = Not bankTemp(MoveDoneRelayIndex)
 
                     If vacuumSwitchState <> bankTemp(VacuumDetectRelayIndex) Then
                         vacuumSwitchState = bankTemp(VacuumDetectRelayIndex)
@@ -678,7 +680,11 @@ Public Class TriPLC
 
         If commThread.ThreadState <> Threading.ThreadState.Unstarted Then
             commThread.Join(100)
+            ' A thread starts only once, so the next Connect polls on a new one.
+            commThread = New System.Threading.Thread(AddressOf UpdateLoop)
+            commThread.Name = "TriPLC Comm Thread"
         End If
+        Me.Close()
 
     End Sub
 
@@ -711,6 +717,12 @@ Public Class TriPLC
                 cmdBuf.Add(CType(&H2A, Byte))     ' <*>
                 cmdBuf.Add(CType(&HD, Byte))     ' <cr>
 
+                ' A reply that came after its command timed out is dropped, so it is not read as
+                ' this command's reply.
+                SyncLock buffer.SyncRoot
+                    buffer.Clear()
+                    dataEvent.Reset()
+                End SyncLock
                 Me.Send(CType(cmdBuf.ToArray(GetType(Byte)), Byte()))
 
                 ' A timeout returns "" and leaves connected unchanged, so callers must treat "" as

@@ -53,8 +53,8 @@ Public Class WRDCntl
 
     ''' <summary>
     ''' Order matters: the port opens first, then host mode is sent, and the poll queue is built
-    ''' before the thread starts because UpdateLoop indexes it. A Thread can be started only once,
-    ''' so Connect can succeed only once per instance.
+    ''' before the thread starts because UpdateLoop indexes it. Disconnect readies a new thread, as
+    ''' a Thread can be started only once.
     ''' </summary>
     Public Function Connect(ByVal Port As String) As Boolean
         Dim retval As Boolean
@@ -346,7 +346,10 @@ Public Class WRDCntl
             ' Waits at most 100 ms, while a poll step can wait up to 1 second, so the thread may
             ' still be running on return.
             commThread.Join(100)
+            commThread = New Threading.Thread(AddressOf UpdateLoop)
+            commThread.Name = "WRD Comm Thread"
         End If
+        Close()
     End Sub
 
     Private Function SendCommand(ByVal Command As String, ByVal ResponseLength As Integer) As String
@@ -358,8 +361,10 @@ Public Class WRDCntl
             Try
                 expectedResponseLength = ResponseLength
                 SyncLock buffer.SyncRoot
-                    ' Cleared before sending so stray bytes are not read as this reply.
+                    ' Cleared before sending so stray bytes, and a signal they left, are not read as
+                    ' this reply.
                     buffer.Clear()
+                    dataEvent.Reset()
                 End SyncLock
                 Send(System.Text.Encoding.ASCII.GetBytes(Command))
                 ' A length of 0 sends without waiting. Otherwise a timeout or exception returns

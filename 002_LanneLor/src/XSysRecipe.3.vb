@@ -52,6 +52,7 @@ Partial Public Class XSysRecipe
                         b.Serialize(myFileStream, CurrentRecipe)
                         myFileStream.Close()
                     Catch ex As Exception
+                        If myFileStream IsNot Nothing Then myFileStream.Close()
                         If MsgBox("Cannot save file " & CurrentRecipeFile & "!" & vbCrLf & "Create new file anyway?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then
                             Exit Sub
                         End If
@@ -79,6 +80,7 @@ Partial Public Class XSysRecipe
                         CurrentRecipe = CType(sp.Deserialize(myNewTemplate), RecipeClass.Recipe)
                         myNewTemplate.Close()
                     Catch ex As Exception
+                        myNewTemplate.Close()
                         MsgBox("Cannot open file " & .FileName & "!")
                         Exit Sub
                     End Try
@@ -129,6 +131,7 @@ Partial Public Class XSysRecipe
                 CurrentRecipe = CType(b.Deserialize(myFileStream), RecipeClass.Recipe)
                 myFileStream.Close()
             Catch ex As Exception
+                myFileStream.Close()
                 MsgBox("Cannot deserialize file " & myFile & "!")
                 Exit Sub
             End Try
@@ -179,6 +182,7 @@ Partial Public Class XSysRecipe
                 b.Serialize(myFileStream, CurrentRecipe)
                 myFileStream.Close()
             Catch ex As Exception
+                If myFileStream IsNot Nothing Then myFileStream.Close()
                 MsgBox("Error while saving file: " & ex.Message)
                 Exit Sub
             End Try
@@ -210,13 +214,16 @@ Partial Public Class XSysRecipe
         If myFile <> "" Then
             Try
                 myFileStream = New IO.FileStream(myFile, IO.FileMode.CreateNew)
-            Catch ex As Exception
+            Catch ex As IO.IOException When IO.File.Exists(myFile)
                 e = MsgBox("File already exists. Overwrite?", MsgBoxStyle.YesNo)
                 If e = MsgBoxResult.Yes Then
                     myFileStream = New IO.FileStream(myFile, IO.FileMode.Create)
                 Else
                     Exit Sub
                 End If
+            Catch ex As Exception
+                MsgBox("Could not save " & myFile & "!")
+                Exit Sub
             End Try
 
             Try
@@ -226,6 +233,7 @@ Partial Public Class XSysRecipe
                 b.Serialize(myFileStream, CurrentRecipe)
                 myFileStream.Close()
             Catch ex As Exception
+                myFileStream.Close()
                 MsgBox("Could not save " & myFile & "!")
                 Exit Sub
             End Try

@@ -430,7 +430,9 @@ Partial Public Class XSysRecipe
                     tplc.Output(TriPLC.Outputs.Optics) = False
                     SleepTime = 3000
                 End If
-                ' The move is issued whether or not either output was switched.
+                ' The move is issued whether or not either output was switched, after SleepTime
+                ' lets a switched one take its part clear.
+                System.Threading.Thread.Sleep(SleepTime)
                 tplc.AxisMoveAbsolute(TriPLC.AxisNumber.Axis1, Position)
             Else
                 MessageBox.Show("Move to position must be a negative number.", "Invalid Entry")

@@ -32,6 +32,7 @@ Partial Public Class frmMain
 					CurrentRecipe = CType(bf.Deserialize(s), RecipeClass.Recipe)
 					s.Close()
 				Catch ex As Exception
+					If s IsNot Nothing Then s.Close()
 					MsgBox("Could not open " & CurrentRecipeFile & "!", MsgBoxStyle.OkOnly)
 					CurrentRecipeFile = ""
 				End Try
@@ -408,7 +409,7 @@ Partial Public Class frmMain
 				Else
 					Dim tFinalTime As TimeSpan = CurrentRecipe.PreheatTime.Subtract(stageTime)
 
-					If tFinalTime.Seconds < 0 Then
+					If tFinalTime < TimeSpan.Zero Then
 						tFinalTime = TimeSpan.Zero
 					End If
 
@@ -420,7 +421,7 @@ Partial Public Class frmMain
 					lblCurrentStageTime.Text = String.Format("{0:0}:{1:00}", stageTime.Minutes, stageTime.Seconds)
 				Else
 					Dim tFinalTime As TimeSpan = CurrentRecipe.PreheatData.Time.Subtract(stageTime)
-					If tFinalTime.Seconds < 0 Then
+					If tFinalTime < TimeSpan.Zero Then
 						tFinalTime = TimeSpan.Zero
 					End If
 					lblCurrentStageTime.Text = String.Format("{0:0}:{1:00}", tFinalTime.Minutes, tFinalTime.Seconds)
@@ -431,7 +432,7 @@ Partial Public Class frmMain
 					lblCurrentStageTime.Text = String.Format("{0:0}:{1:00}", stageTime.Minutes, stageTime.Seconds)
 				Else
 					Dim tFinalTime As TimeSpan = CurrentRecipe.SoakData.Time.Subtract(stageTime)
-					If tFinalTime.Seconds < 0 Then
+					If tFinalTime < TimeSpan.Zero Then
 						tFinalTime = TimeSpan.Zero
 					End If
 					lblCurrentStageTime.Text = String.Format("{0:0}:{1:00}", tFinalTime.Minutes, tFinalTime.Seconds)
@@ -442,7 +443,7 @@ Partial Public Class frmMain
 					lblCurrentStageTime.Text = String.Format("{0:0}:{1:00}", stageTime.Minutes, stageTime.Seconds)
 				Else
 					Dim tFinalTime As TimeSpan = CurrentRecipe.ReflowData.Time.Subtract(stageTime)
-					If tFinalTime.Seconds < 0 Then
+					If tFinalTime < TimeSpan.Zero Then
 						tFinalTime = TimeSpan.Zero
 					End If
 					lblCurrentStageTime.Text = String.Format("{0:0}:{1:00}", tFinalTime.Minutes, tFinalTime.Seconds)
@@ -453,7 +454,7 @@ Partial Public Class frmMain
 					lblCurrentStageTime.Text = String.Format("{0:0}:{1:00}", stageTime.Minutes, stageTime.Seconds)
 				Else
 					Dim tFinalTime As TimeSpan = CurrentRecipe.CoolingData.Time.Subtract(stageTime)
-					If tFinalTime.Seconds < 0 Then
+					If tFinalTime < TimeSpan.Zero Then
 						tFinalTime = TimeSpan.Zero
 					End If
 					lblCurrentStageTime.Text = String.Format("{0:0}:{1:00}", tFinalTime.Minutes, tFinalTime.Seconds)

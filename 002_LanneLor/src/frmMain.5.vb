@@ -42,13 +42,16 @@ Partial Public Class frmMain
 			Try
 				'See if file exists
 				File = New System.IO.FileStream(FileName, IO.FileMode.CreateNew)
-			Catch ex As Exception
+			Catch ex As IO.IOException When IO.File.Exists(FileName)
 				Dim res As MsgBoxResult = MsgBox("File already exists. Overwrite?", MsgBoxStyle.YesNo)
 				If res = MsgBoxResult.Yes Then
 					File = New System.IO.FileStream(FileName, IO.FileMode.Create)
 				Else
 					Exit Sub
 				End If
+			Catch ex As Exception
+				MsgBox("Could not save " & FileName & "!")
+				Exit Sub
 			End Try
 
 			Try
@@ -61,6 +64,7 @@ Partial Public Class frmMain
 
 				FileNameTxt.Text = System.IO.Path.GetFileNameWithoutExtension(CurrentRecipeFile)
 			Catch ex As Exception
+				File.Close()
 				MsgBox("Could not save " & FileName & "!")
 				Exit Sub
 			End Try
@@ -87,10 +91,10 @@ Partial Public Class frmMain
 
 
             Try
-                Dim File As New System.IO.FileStream(CurrentRecipeFile, IO.FileMode.Create)
-                Dim formatter As New System.Runtime.Serialization.Formatters.Soap.SoapFormatter(Nothing, New StreamingContext(StreamingContextStates.File))
-                formatter.Serialize(File, CurrentRecipe)
-                File.Close()
+                Using File As New System.IO.FileStream(CurrentRecipeFile, IO.FileMode.Create)
+                    Dim formatter As New System.Runtime.Serialization.Formatters.Soap.SoapFormatter(Nothing, New StreamingContext(StreamingContextStates.File))
+                    formatter.Serialize(File, CurrentRecipe)
+                End Using
 
                 FileNameTxt.Text = System.IO.Path.GetFileNameWithoutExtension(CurrentRecipeFile)
 
@@ -116,11 +120,11 @@ Partial Public Class frmMain
 
         If FileName <> "" Then
             Try
-                Dim File As New System.IO.FileStream(FileName, IO.FileMode.Open)
-                Dim formatter As New System.Runtime.Serialization.Formatters.Soap.SoapFormatter(Nothing, New StreamingContext(StreamingContextStates.File))
-                formatter.Binder = New RecipeClass.OldRecipeDeserializationBinder
-                CurrentRecipe = DirectCast(formatter.Deserialize(File), RecipeClass.Recipe)
-                File.Close()
+                Using File As New System.IO.FileStream(FileName, IO.FileMode.Open)
+                    Dim formatter As New System.Runtime.Serialization.Formatters.Soap.SoapFormatter(Nothing, New StreamingContext(StreamingContextStates.File))
+                    formatter.Binder = New RecipeClass.OldRecipeDeserializationBinder
+                    CurrentRecipe = DirectCast(formatter.Deserialize(File), RecipeClass.Recipe)
+                End Using
 
             Catch ex As Exception
                 MsgBox("Could not open " & FileName & "!")
@@ -396,6 +400,7 @@ Partial Public Class frmMain
                         File = New IO.FileStream(CurrentRecipeFile, IO.FileMode.Create)
                     Catch ex As Exception
                         MsgBox("Cannot create/save file " & CurrentRecipeFile & "!")
+                        EndOfProcessRun()
                         Exit Sub
                     End Try
                     Try
@@ -403,7 +408,9 @@ Partial Public Class frmMain
                         formatter.Serialize(File, CurrentRecipe)
                         File.Close()
                     Catch ex As Exception
+                        File.Close()
                         MsgBox("Cannot serialize file " & CurrentRecipeFile)
+                        EndOfProcessRun()
                         Exit Sub
                     End Try
 
@@ -420,6 +427,7 @@ Partial Public Class frmMain
             Debug.WriteLine("Thread aborted")
         Catch ex As Exception
             myTrace.WriteLine("Exception in Installation Sequence: " & ex.Message)
+            BeginInvoke(New EventHandler(AddressOf StopCmd_Click), New Object() {StopCmd, EventArgs.Empty})
 
             Debug.WriteLine("Exception in RunInstallation: " & ex.Message)
 
@@ -498,6 +506,7 @@ Partial Public Class frmMain
                         File = New IO.FileStream(CurrentRecipeFile, IO.FileMode.Create)
                     Catch ex As Exception
                         MsgBox("Cannot create/save file " & CurrentRecipeFile & "!")
+                        EndOfProcessRun()
                         Exit Sub
                     End Try
                     Try
@@ -505,7 +514,9 @@ Partial Public Class frmMain
                         formatter.Serialize(File, CurrentRecipe)
                         File.Close()
                     Catch ex As Exception
+                        File.Close()
                         MsgBox("Cannot serialize file " & CurrentRecipeFile)
+                        EndOfProcessRun()
                         Exit Sub
                     End Try
 
@@ -522,6 +533,7 @@ Partial Public Class frmMain
             Debug.WriteLine("Thread aborted")
         Catch ex As Exception
             myTrace.WriteLine("Exception in Removal Sequence: " & ex.Message)
+            BeginInvoke(New EventHandler(AddressOf StopCmd_Click), New Object() {StopCmd, EventArgs.Empty})
 
             Debug.WriteLine("Exception in RunInstallation: " & ex.Message)
         End Try
@@ -595,6 +607,7 @@ Partial Public Class frmMain
             Debug.WriteLine("Thread aborted")
         Catch ex As Exception
             myTrace.WriteLine("Exception in Installation Sequence: " & ex.Message)
+            BeginInvoke(New EventHandler(AddressOf StopCmd_Click), New Object() {StopCmd, EventArgs.Empty})
 
             Debug.WriteLine("Exception in RunInstallation: " & ex.Message)
 
@@ -673,6 +686,7 @@ Partial Public Class frmMain
             Debug.WriteLine("Thread aborted")
         Catch ex As Exception
             myTrace.WriteLine("Exception in Removal Sequence: " & ex.Message)
+            BeginInvoke(New EventHandler(AddressOf StopCmd_Click), New Object() {StopCmd, EventArgs.Empty})
 
             Debug.WriteLine("Exception in RunRemoval: " & ex.Message)
         End Try
@@ -746,6 +760,7 @@ Partial Public Class frmMain
                     File = New IO.FileStream(CurrentRecipeFile, IO.FileMode.Create)
                 Catch ex As Exception
                     MsgBox("Cannot create/save file " & CurrentRecipeFile & "!")
+                    EndOfProcessRun()
                     Exit Sub
                 End Try
                 Try
@@ -753,7 +768,9 @@ Partial Public Class frmMain
                     formatter.Serialize(File, CurrentRecipe)
                     File.Close()
                 Catch ex As Exception
+                    File.Close()
                     MsgBox("Cannot serialize file " & CurrentRecipeFile)
+                    EndOfProcessRun()
                     Exit Sub
                 End Try
 

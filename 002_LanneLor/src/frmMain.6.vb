@@ -294,7 +294,7 @@ Partial Public Class frmMain
         tplc.AxisJogStop(TriPLC.AxisNumber.Axis1)
     End Sub
 
-    Private Sub btnMoveTo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles btnMoveTo.KeyPress
+    Private Sub btnMoveTo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMoveTo.KeyPress
         ' Only digits, '.', '-' and backspace get through. Text such as "1.2.3" can still pass,
         ' and the parse in MoveToCmd_Click catches that.
         e.Handled = (e.KeyChar < "0" Or e.KeyChar > "9") And Not e.KeyChar = "." And Not e.KeyChar = Chr(8) And Not e.KeyChar = "-"
@@ -330,7 +330,8 @@ Partial Public Class frmMain
                     TimeD = 3000
                 End If
 
-                ' The move is issued right after the outputs change; nothing here waits for them.
+                ' The move waits TimeD for a switched output to take its part clear.
+                System.Threading.Thread.Sleep(TimeD)
                 tplc.AxisMoveAbsolute(TriPLC.AxisNumber.Axis1, MoveToPosition)
 
             Else

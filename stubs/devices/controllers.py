@@ -98,8 +98,8 @@ class Axis:
         nest, optics = 1 - (self.outputs >> 3 & 1), 1 - (self.outputs >> 2 & 1)
         return (self.pos <= 0) | nest << 2 | optics << 3 | self.station.out[2] << 4
 
-    def status(self):                   # busy, error, vacuum detect, homed, homing
-        return ((self.mode is not None) | self.station.out[2] << 2 | self.homed << 3
+    def status(self):                   # move done, error, vacuum detect, homed, homing
+        return ((self.mode is None) | self.station.out[2] << 2 | self.homed << 3
                 | (self.mode == "home") << 4)
 
     def feed(self, data):

@@ -250,11 +250,19 @@ Public Class OperatorTests
         Click(options.btnBackup)
         Assert.Equal(1.5!, MIRENOConfigSettings.Load(backup).FullSpeed)
         config.FullSpeed = 1.0!
+        Dim broken As String = Path.Combine(dir, "broken.config")
+        File.WriteAllText(broken, "not a configuration")
+        Chosen(broken)
+        Click(options.btnRestore)
+        Assert.Equal(1.0!, config.FullSpeed)
+        Assert.Equal("Unable to restore the configuration from " & broken & ".", said.Last())
         Chosen(backup)
         Click(options.btnRestore)
         Assert.Equal(1.5!, config.FullSpeed)
         Assert.Equal(1.5!, MIRENOConfigSettings.Load(CONFIG_FILE).FullSpeed)
         Assert.Equal("You must restart the software before these settings will take effect.", said.Last())
+        Click(options.OkBtn)
+        Assert.Equal(1.5!, MIRENOConfigSettings.Load(CONFIG_FILE).FullSpeed)
     End Sub
 
     <Fact>
@@ -263,6 +271,11 @@ Public Class OperatorTests
         CurrentRecipe.Description = {"Board 7", "rev B"}
         CurrentRecipe.AlwaysUseBoardTC = True
         CurrentRecipe.SoakData.Time = TimeSpan.FromSeconds(75)
+        Dim missing As String = Path.Combine(dir, "missing", "board7.rcp")
+        Chosen(missing)
+        OnScreen(Sub() main.mnuFileSaveAs.PerformClick())
+        Assert.Equal({"Could not save " & missing & "!"}, said.ToArray())
+        said.Clear()
         Dim saved As String = Path.Combine(dir, "board7.rcp")
         Chosen(saved)
         OnScreen(Sub() main.mnuFileSaveAs.PerformClick())
@@ -349,6 +362,10 @@ Public Class OperatorTests
                      editor.CoolTimeTxt.Focus()
                      editor.CoolTimeTxt.Text = "2:15"
                  End Sub)
+        Dim missing As String = Path.Combine(dir, "missing", "typed.rcp")
+        Chosen(missing)
+        OnScreen(Sub() editor.mnuFileSaveAs.PerformClick())
+        Assert.Equal({"Could not save " & missing & "!"}, said.ToArray())
         Dim saved As String = Path.Combine(dir, "typed.rcp")
         Chosen(saved)
         OnScreen(Sub() editor.mnuFileSave.PerformClick())
@@ -377,6 +394,15 @@ Public Class OperatorTests
         Click(editor.SoakGoToCmd)
         Assert.True(Until(Function() Math.Abs(tplc.AxisPosition(TriPLC.AxisNumber.Axis1) + 0.2) < 0.002))
         Assert.True(Until(Function() editor.CurZPosTxt.Text = "-0.200"))
+        ' Below the nest clearance with the nest in, the axis waits until the nest is out.
+        Click(main.chkNest)
+        Assert.True(Until(Function() Not tplc.Input(TriPLC.Inputs.Nest)))
+        Dim busyWhenClear As Boolean = True
+        AddHandler tplc.InputChanged, Sub(i, state) If i = TriPLC.Inputs.Nest AndAlso state Then busyWhenClear = tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1)
+        CurrentRecipe.ReflowZPos = -0.6!
+        Click(editor.ReflowGoToCmd)
+        Assert.True(Until(Function() Math.Abs(tplc.AxisPosition(TriPLC.AxisNumber.Axis1) + 0.6) < 0.002))
+        Assert.False(busyWhenClear)
     End Sub
 
     <Fact>
@@ -450,7 +476,10 @@ Public Class OperatorTests
         Home()
         Click(main.chkNest)
         Assert.True(Until(Function() Not tplc.Input(TriPLC.Inputs.Nest) AndAlso OnScreen(Function() main.NestSensorLbl.BackColor) = Color.Transparent))
+        Dim busyWhenClear As Boolean = True
+        AddHandler tplc.InputChanged, Sub(i, state) If i = TriPLC.Inputs.Nest AndAlso state Then busyWhenClear = tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1)
         MoveTo(-0.8!)
+        Assert.False(busyWhenClear)
         Assert.False(tplc.Output(TriPLC.Outputs.Nest))
         Assert.Equal("-0.800", OnScreen(Function() main.lblCurrentZLocation.Text))
         Click(main.chkNest)
@@ -491,6 +520,9 @@ Public Class OperatorTests
         Click(main.CameraCmd)
         Dim cam As CameraView = camView
         Assert.True(OnScreen(Function() cam.Visible And cam.picCapturePro.Preview))
+        Dim focused As Control = OnScreen(Function() cam.ActiveControl)
+        OnScreen(Sub() GetType(CameraView).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cam, New Object() {Keys.Tab}))
+        Assert.NotSame(focused, OnScreen(Function() cam.ActiveControl))
         Dim start As Single = tplc.AxisPosition(TriPLC.AxisNumber.Axis1)
         Handle(cam, "CameraView_KeyDown", New KeyEventArgs(Keys.Down))
         Assert.True(Until(Function() tplc.AxisPosition(TriPLC.AxisNumber.Axis1) < start - 0.2))

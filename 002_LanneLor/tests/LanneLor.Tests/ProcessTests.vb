@@ -251,6 +251,23 @@ Public Class ProcessTests
     End Sub
 
     <Fact>
+    Public Sub TeachRunsEndWhenTheRecipeOrThePlotCannotBeSaved()
+        Launch(MachineType.M)
+        Dim unsaved As String = Path.Combine(dir, "missing", "teach.rcp")
+        [Global]("CurrentRecipeFile") = unsaved
+        RunToEnd("RunRemovalHakko", True)
+        Assert.Contains("Cannot create/save file " & unsaved & "!", prompts)
+        ' Saving the plot data into a folder that is gone throws within the cycle, which then stops.
+        [Global]("CurrentRecipeFile") = Path.Combine(dir, "teach.rcp")
+        main.processPlot.DataPath = Directory.CreateDirectory(Path.Combine(dir, "plots")).FullName
+        Directory.Delete(main.processPlot.DataPath)
+        StartBehindKeyCheck("RunInstallationHakko", True)
+        Assert.True(SpinUntil(Function() Not CBool([Global]("Teaching")), 30))
+        Assert.True(OnScreen(Function() main.StartCmd.Enabled))
+        Assert.Equal(0, CType([Global]("wrd"), WRDCntl).TopHeaterSetpoint)
+    End Sub
+
+    <Fact>
     Public Sub RemovalRunOnTheOtherMachineType()
         Launch(MachineType.M)
         Dim temps() As Integer = RunToEnd("RunRemovalHakko", False)

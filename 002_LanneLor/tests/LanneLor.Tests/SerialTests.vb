@@ -16,6 +16,7 @@ Public Class SerialTests
 
     Public Sub New()
         Devices("start.sh", dir)
+        myTrace = New TextWriterTraceListener(New StringWriter)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -115,6 +116,14 @@ Public Class SerialTests
         Assert.True(WaitFor(Function() tplc.AxisPosition(TriPLC.AxisNumber.Axis1) < 1.0))
         tplc.AxisStop(TriPLC.AxisNumber.Axis1)
         Assert.True(WaitFor(Function() Not tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1)))
+        tplc.AxisHome(TriPLC.AxisNumber.Axis2)
+        Assert.True(tplc.IsConnected)
+        ' Connected again after Disconnect, the axis is polled once more (a failed Connect would show a message box).
+        tplc.Disconnect()
+        Dim reconnect As Threading.Tasks.Task(Of Boolean) = Threading.Tasks.Task.Run(Function() tplc.Connect(Path.Combine(dir, "ctl2")))
+        Assert.True(reconnect.Wait(5000) AndAlso reconnect.Result)
+        tplc.AxisMoveAbsolute(TriPLC.AxisNumber.Axis1, 0.5)
+        Assert.True(WaitFor(Function() Not tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1) AndAlso tplc.AxisPosition(TriPLC.AxisNumber.Axis1) = 0.5))
     End Sub
 
     <Fact>
