@@ -1,6 +1,6 @@
 namespace AxiPlotLibrary
 {
-    // The event objects the delegates in AxisPlotWrapper.cs carry. Each holds the callback's
+    // The event objects the delegates in PlotEventHandlers.cs carry. Each holds the callback's
     // arguments as public fields, set by its constructor in the order the multicasters pass them;
     // a multicaster reads the by-reference ones back after the raise.
 
