@@ -1,6 +1,5 @@
 namespace AxiPlotLibrary
 {
-    using System;
     using System.ComponentModel;
     using System.Windows.Forms;
 

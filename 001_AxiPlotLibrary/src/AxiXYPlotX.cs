@@ -1,9 +1,7 @@
 namespace AxiPlotLibrary
 {
-    using System;
     using System.Runtime.CompilerServices;
     using System.Windows.Forms;
-    using System.Drawing;
     
     
     /// <summary>
