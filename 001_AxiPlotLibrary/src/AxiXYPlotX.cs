@@ -649,7 +649,7 @@ namespace AxiPlotLibrary
                 // Alpha is dropped in this conversion. A color set with alpha 128 reads back
                 // opaque, and SystemColors values are sent as system-color indexes rather than
                 // fixed RGB.
-                ocx.BackGroundColor = ((uint)(AxHost.GetOleColorFromColor(value)));
+                ocx.BackGroundColor = AxHost.GetOleColorFromColor(value);
             }
         }
 
@@ -967,7 +967,7 @@ namespace AxiPlotLibrary
                 }
                 // System.Drawing.Font has no setters, so changing the returned object is not
                 // possible. To change the title font, assign a new Font.
-                return ((System.Drawing.Font)(AxHost.GetFontFromIFont(ocx.TitleFont)));
+                return AxHost.GetFontFromIFont(ocx.TitleFont);
             }
             set
             {
@@ -1003,7 +1003,7 @@ namespace AxiPlotLibrary
                 {
                     throw new AxHost.InvalidActiveXStateException("TitleFontColor", AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                ocx.TitleFontColor = ((uint)(AxHost.GetOleColorFromColor(value)));
+                ocx.TitleFontColor = AxHost.GetOleColorFromColor(value);
             }
         }
 
@@ -1227,7 +1227,7 @@ namespace AxiPlotLibrary
                 {
                     throw new AxHost.InvalidActiveXStateException("HintsFont", AxHost.ActiveXInvokeKind.PropertyGet);
                 }
-                return ((System.Drawing.Font)(AxHost.GetFontFromIFont(ocx.HintsFont)));
+                return AxHost.GetFontFromIFont(ocx.HintsFont);
             }
             set
             {
@@ -1261,7 +1261,7 @@ namespace AxiPlotLibrary
                 {
                     throw new AxHost.InvalidActiveXStateException("HintsFontColor", AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                ocx.HintsFontColor = ((uint)(AxHost.GetOleColorFromColor(value)));
+                ocx.HintsFontColor = AxHost.GetOleColorFromColor(value);
             }
         }
 
@@ -1279,7 +1279,7 @@ namespace AxiPlotLibrary
                 {
                     throw new AxHost.InvalidActiveXStateException("AnnotationDefaultFont", AxHost.ActiveXInvokeKind.PropertyGet);
                 }
-                return ((System.Drawing.Font)(AxHost.GetFontFromIFont(ocx.AnnotationDefaultFont)));
+                return AxHost.GetFontFromIFont(ocx.AnnotationDefaultFont);
             }
             set
             {
@@ -1313,7 +1313,7 @@ namespace AxiPlotLibrary
                 {
                     throw new AxHost.InvalidActiveXStateException("AnnotationDefaultFontColor", AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                ocx.AnnotationDefaultFontColor = ((uint)(AxHost.GetOleColorFromColor(value)));
+                ocx.AnnotationDefaultFontColor = AxHost.GetOleColorFromColor(value);
             }
         }
 
@@ -1365,7 +1365,7 @@ namespace AxiPlotLibrary
                 {
                     throw new AxHost.InvalidActiveXStateException("AnnotationDefaultBrushColor", AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                ocx.AnnotationDefaultBrushColor = ((uint)(AxHost.GetOleColorFromColor(value)));
+                ocx.AnnotationDefaultBrushColor = AxHost.GetOleColorFromColor(value);
             }
         }
 
@@ -1417,7 +1417,7 @@ namespace AxiPlotLibrary
                 {
                     throw new AxHost.InvalidActiveXStateException("AnnotationDefaultPenColor", AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                ocx.AnnotationDefaultPenColor = ((uint)(AxHost.GetOleColorFromColor(value)));
+                ocx.AnnotationDefaultPenColor = AxHost.GetOleColorFromColor(value);
             }
         }
 
@@ -1764,7 +1764,7 @@ namespace AxiPlotLibrary
                 {
                     throw new AxHost.InvalidActiveXStateException("BackGroundGradientStartColor", AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                ocx.BackGroundGradientStartColor = ((uint)(AxHost.GetOleColorFromColor(value)));
+                ocx.BackGroundGradientStartColor = AxHost.GetOleColorFromColor(value);
             }
         }
 
@@ -1790,7 +1790,7 @@ namespace AxiPlotLibrary
                 {
                     throw new AxHost.InvalidActiveXStateException("BackGroundGradientStopColor", AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                ocx.BackGroundGradientStopColor = ((uint)(AxHost.GetOleColorFromColor(value)));
+                ocx.BackGroundGradientStopColor = AxHost.GetOleColorFromColor(value);
             }
         }
 
@@ -4219,7 +4219,7 @@ namespace AxiPlotLibrary
             {
                 throw new AxHost.InvalidActiveXStateException("GetSnapShotPicture", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ((System.Drawing.Image)(AxHost.GetPictureFromIPicture(ocx.GetSnapShotPicture())));
+            return AxHost.GetPictureFromIPicture(ocx.GetSnapShotPicture());
         }
         
         public virtual void Save()
