@@ -135,7 +135,7 @@ Public Class ObriRenControl
 #Region "Data Cursor - zoomer"
     Private currentSlopeTool As SlopeTool
     Private dCursor As DataCursor
-    Private tb As MeasureTool
+    Private measureTool As MeasureTool
     Private Sub DefaultMenuToolsDataCursor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultMenuToolsDataCursor.Click
         ' At most one data cursor exists. Unchecking the menu item deletes it and drops the
         ' reference.
@@ -153,11 +153,11 @@ Public Class ObriRenControl
     Private Sub DefaultMenuToolsTimeBetween_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultMenuToolsTimeBetween.Click
         ' At most one measure tool exists. The previous one is removed from the plot before a new
         ' one replaces it.
-        If Me.tb IsNot Nothing Then
-            tb.Delete()
+        If Me.measureTool IsNot Nothing Then
+            measureTool.Delete()
         End If
 
-        Me.tb = New MeasureTool(Me.mainPlot)
+        Me.measureTool = New MeasureTool(Me.mainPlot)
     End Sub
 
     Private Sub DefaultMenuToolsClearMarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultMenuToolsClearMarks.Click
@@ -165,8 +165,8 @@ Public Class ObriRenControl
     End Sub
     Private Sub DefaultMenuHideMarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultMenuHideMarks.Click
         Me.DefaultMenuHideMarks.Checked = Not Me.DefaultMenuHideMarks.Checked
-        If tb IsNot Nothing Then
-            tb.Visible = Not Me.DefaultMenuHideMarks.Checked
+        If measureTool IsNot Nothing Then
+            measureTool.Visible = Not Me.DefaultMenuHideMarks.Checked
         End If
         Dim i As Integer
         ' The hide state is applied only to markers existing now. Markers added later start with
@@ -432,7 +432,7 @@ Public Class ObriRenControl
         End Set
     End Property
 
-    Private Sub DefaultMenuSaveJPG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultMenuSaveImage.Click
+    Private Sub DefaultMenuSaveImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultMenuSaveImage.Click
         Dim extension As String
 
         With Me.savePlotDataDialog
@@ -483,9 +483,9 @@ Public Class ObriRenControl
     ''' alone and goes only through its menu toggle.
     ''' </summary>
     Private Sub ClearAllAnnotations()
-        If Me.tb IsNot Nothing Then
-            tb.Delete()
-            tb = Nothing
+        If Me.measureTool IsNot Nothing Then
+            measureTool.Delete()
+            measureTool = Nothing
         End If
 
         ' Slope tools are taken off from the last index so earlier indices never shift during
@@ -512,8 +512,8 @@ Public Class ObriRenControl
     End Sub
 
     Private Sub SetMarkersBlackAndWhite(ByVal BlackAndWhite As Boolean)
-        If tb IsNot Nothing Then
-            tb.BlackAndWhite = BlackAndWhite
+        If measureTool IsNot Nothing Then
+            measureTool.BlackAndWhite = BlackAndWhite
         End If
 
         Dim i As Integer
