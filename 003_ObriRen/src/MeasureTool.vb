@@ -166,7 +166,7 @@ Friend Class MeasureTool
             End With
         End With
         AddHandler plot.OnGotFocusChannel, AddressOf OnGotFocusChannel
-        AddHandler plot.OnMouseMoveDataView, AddressOf OnMouseMoveDataView
+        AddHandler plot.OnMouseMoveDataView, AddressOf OnMouseMoveDataViewStart
         AddHandler plot.OnMouseDownDataView, AddressOf OnMouseDownDataView
         AddHandler plot.OnXAxisMinSpanChange, AddressOf OnXAxisMinSpanChange
         AddHandler plot.OnYAxisMinSpanChange, AddressOf OnYAxisMinSpanChange
@@ -178,10 +178,10 @@ Friend Class MeasureTool
         'Remove Event Handlers..
         RemoveHandler plot.OnMouseDownDataView, AddressOf OnMouseDownDataView
         RemoveHandler plot.OnGotFocusChannel, AddressOf OnGotFocusChannel
-        RemoveHandler plot.OnMouseMoveDataView, AddressOf OnMouseMoveDataView
+        RemoveHandler plot.OnMouseMoveDataView, AddressOf OnMouseMoveDataViewStart
         ' Either move handler may be attached, depending on how many clicks have happened, so both
         ' are removed.
-        RemoveHandler plot.OnMouseMoveDataView, AddressOf OnMouseMoveDataView2
+        RemoveHandler plot.OnMouseMoveDataView, AddressOf OnMouseMoveDataViewEnd
         RemoveHandler plot.OnXAxisMinSpanChange, AddressOf OnXAxisMinSpanChange
         RemoveHandler plot.OnYAxisMinSpanChange, AddressOf OnYAxisMinSpanChange
 
@@ -206,7 +206,7 @@ Friend Class MeasureTool
         YEndLabel = Nothing
         plot = Nothing
     End Sub
-    Private Sub OnMouseMoveDataView(ByVal Sender As Object, ByVal e As AxiPlotLibrary.IiPlotXEvents_OnMouseMoveDataViewEvent)
+    Private Sub OnMouseMoveDataViewStart(ByVal Sender As Object, ByVal e As AxiPlotLibrary.IiPlotXEvents_OnMouseMoveDataViewEvent)
         ' mouseY is computed but not used. Only the X position drives the cursor, and its height
         ' always comes from the curve.
         Dim mouseX As Double = plot.XAxis(0).PixelsToPosition(e.x)
@@ -227,7 +227,7 @@ Friend Class MeasureTool
         YStartLabel.Text = String.Format("{0:0}", YStart.Y)
 
     End Sub
-    Private Sub OnMouseMoveDataView2(ByVal Sender As Object, ByVal e As AxiPlotLibrary.IiPlotXEvents_OnMouseMoveDataViewEvent)
+    Private Sub OnMouseMoveDataViewEnd(ByVal Sender As Object, ByVal e As AxiPlotLibrary.IiPlotXEvents_OnMouseMoveDataViewEvent)
         Dim mouseX As Double = plot.XAxis(0).PixelsToPosition(e.x)
         Dim mouseY As Double = plot.GetYAxisByName(plot.Channel(selectedChannel).YAxisName).PixelsToPosition(e.y)
 
@@ -254,8 +254,8 @@ Friend Class MeasureTool
     ''' </summary>
     Private Sub OnMouseDownDataView(ByVal Sender As Object, ByVal e As AxiPlotLibrary.IiPlotXEvents_OnMouseDownDataViewEvent)
         If firstMark Then
-            RemoveHandler plot.OnMouseMoveDataView, AddressOf OnMouseMoveDataView
-            AddHandler plot.OnMouseMoveDataView, AddressOf OnMouseMoveDataView2
+            RemoveHandler plot.OnMouseMoveDataView, AddressOf OnMouseMoveDataViewStart
+            AddHandler plot.OnMouseMoveDataView, AddressOf OnMouseMoveDataViewEnd
             XEnd.X = XStart.X
             XEnd.X2 = XStart.X2
             XEnd.Y = XStart.Y
@@ -276,7 +276,7 @@ Friend Class MeasureTool
 
             firstMark = False
         Else
-            RemoveHandler plot.OnMouseMoveDataView, AddressOf OnMouseMoveDataView2
+            RemoveHandler plot.OnMouseMoveDataView, AddressOf OnMouseMoveDataViewEnd
         End If
     End Sub
     ''' <summary>
