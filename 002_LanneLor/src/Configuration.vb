@@ -1,7 +1,5 @@
 Option Explicit On 
 
-Imports TriPLC.Constants
-Imports TriPLC
 Imports System.ComponentModel
 Imports System.IO
 

@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
-Imports PVision
-Imports ObriRen.ObriRenter
 Partial Public Class XSysRecipe
     Inherits System.Windows.Forms.Form
 

@@ -15,8 +15,6 @@ Imports System.Runtime.Serialization.Formatters
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.Math
 Imports PegasusImaging.WinForms.CapturePro3
-Imports PegasusImaging.WinForms.CapturePro3.Types
-Imports SerialPort
 #End Region
 
 Partial Public Class frmMain
