@@ -63,10 +63,10 @@ Partial Public Class XSysRecipe
     ''' Clearing first stops repeated plots from piling up points.
     ''' </summary>
     Private Sub PlotReflowTemp(ByVal minutes As Integer)
-        ClearPlotChannel(1)
-        recipePlot.Channel(1).AddXY(0, CurrentRecipe.ReflowTemp)
+        ClearPlotChannel(ReflowChannel)
+        recipePlot.Channel(ReflowChannel).AddXY(0, CurrentRecipe.ReflowTemp)
         ' Make the reflow temp line about as thick as the other line, so the axis is scaled optimaly
-        recipePlot.Channel(1).AddXY(minutes, CurrentRecipe.ReflowTemp)
+        recipePlot.Channel(ReflowChannel).AddXY(minutes, CurrentRecipe.ReflowTemp)
     End Sub
 
     ''' <summary>
@@ -76,22 +76,22 @@ Partial Public Class XSysRecipe
     ''' </summary>
     Private Sub PlotRecipe()
         Dim iTime As Double = 0
-        ClearPlotChannel(0)
+        ClearPlotChannel(RecipeChannel)
         ' Load latest data
-        recipePlot.Channel(0).AddXY(iTime, CurrentRecipe.PreheatStartTemp)
+        recipePlot.Channel(RecipeChannel).AddXY(iTime, CurrentRecipe.PreheatStartTemp)
 
         iTime = iTime + CurrentRecipe.PreheatData.Time.TotalMinutes
-        recipePlot.Channel(0).AddXY(iTime, CurrentRecipe.PreheatData.PartTargetTemp)
+        recipePlot.Channel(RecipeChannel).AddXY(iTime, CurrentRecipe.PreheatData.PartTargetTemp)
 
         iTime = iTime + CurrentRecipe.SoakData.Time.TotalMinutes
-        recipePlot.Channel(0).AddXY(iTime, CurrentRecipe.SoakData.PartTargetTemp)
+        recipePlot.Channel(RecipeChannel).AddXY(iTime, CurrentRecipe.SoakData.PartTargetTemp)
 
         iTime = iTime + CurrentRecipe.ReflowData.Time.TotalMinutes
-        recipePlot.Channel(0).AddXY(iTime, CurrentRecipe.ReflowData.PartTargetTemp)
+        recipePlot.Channel(RecipeChannel).AddXY(iTime, CurrentRecipe.ReflowData.PartTargetTemp)
 
         ' Cooling ends back at the preheat start temperature, not at a separate cooling target.
         iTime = iTime + CurrentRecipe.CoolingData.Time.TotalMinutes
-        recipePlot.Channel(0).AddXY(iTime, CurrentRecipe.PreheatStartTemp)
+        recipePlot.Channel(RecipeChannel).AddXY(iTime, CurrentRecipe.PreheatStartTemp)
 
         ' Make the reflow temp line about as thick as the other line, so the axis is scaled optimaly
         PlotReflowTemp(CInt(iTime))
