@@ -208,59 +208,52 @@ Partial Public Class XSysRecipe
     End Sub
 
     Private Sub BoardPlaceGoToCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoardPlaceGoToCmd.Click
-        Dim bReturn As Boolean
         If CheckHomeStatus() = False Then Exit Sub
         ' A click while the axis is still moving is silently ignored rather than queued.
         If tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1) = False Then
-            bReturn = MoveToPosition(CurrentRecipe.BoardPlaceZ)
+            MoveToPosition(CurrentRecipe.BoardPlaceZ)
         End If
     End Sub
 
     Private Sub BoardPosGoToCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoardPosGoToCmd.Click
-        Dim bReturn As Boolean
         If CheckHomeStatus() = False Then Exit Sub
         If tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1) = False Then
-            bReturn = MoveToPosition(CurrentRecipe.BoardZPos)
+            MoveToPosition(CurrentRecipe.BoardZPos)
         End If
     End Sub
 
     Private Sub FocusGoToCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FocusGoToCmd.Click
-        Dim bReturn As Boolean
         If CheckHomeStatus() = False Then Exit Sub
         If tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1) = False Then
-            bReturn = MoveToPosition(CurrentRecipe.FocusZPos)
+            MoveToPosition(CurrentRecipe.FocusZPos)
         End If
     End Sub
 
     Private Sub NestGoToCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NestGoToCmd.Click
-        Dim bReturn As Boolean
         If CheckHomeStatus() = False Then Exit Sub
         If tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1) = False Then
-            bReturn = MoveToPosition(CurrentRecipe.NestZPos)
+            MoveToPosition(CurrentRecipe.NestZPos)
         End If
     End Sub
 
     Private Sub PreheatGoToCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreheatGoToCmd.Click
-        Dim bReturn As Boolean
         If CheckHomeStatus() = False Then Exit Sub
         If tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1) = False Then
-            bReturn = MoveToPosition(CurrentRecipe.PreheatZPos)
+            MoveToPosition(CurrentRecipe.PreheatZPos)
         End If
     End Sub
 
     Private Sub ReflowGoToCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReflowGoToCmd.Click
-        Dim bReturn As Boolean
         If CheckHomeStatus() = False Then Exit Sub
         If tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1) = False Then
-            bReturn = MoveToPosition(CurrentRecipe.ReflowZPos)
+            MoveToPosition(CurrentRecipe.ReflowZPos)
         End If
     End Sub
 
     Private Sub SoakGoToCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SoakGoToCmd.Click
-        Dim bReturn As Boolean
         If CheckHomeStatus() = False Then Exit Sub
         If tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1) = False Then
-            bReturn = MoveToPosition(CurrentRecipe.SoakZPos)
+            MoveToPosition(CurrentRecipe.SoakZPos)
         End If
     End Sub
 
@@ -401,10 +394,9 @@ Partial Public Class XSysRecipe
     End Sub
 
     Private Sub NestPlaceGoToCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NestPlaceGoToCmd.Click
-        Dim bReturn As Boolean
         If CheckHomeStatus() = False Then Exit Sub
         If tplc.IsAxisBusy(TriPLC.AxisNumber.Axis1) = False Then
-            bReturn = MoveToPosition(CurrentRecipe.NestPlaceZ)
+            MoveToPosition(CurrentRecipe.NestPlaceZ)
         End If
     End Sub
 
