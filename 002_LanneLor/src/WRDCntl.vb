@@ -112,7 +112,7 @@ Public Class WRDCntl
                     value = CBool(status.Substring(i * 2, 1))
                     If value <> inputBank(i) Then
                         ' check for low air or med air being shut off while the top heater is on
-                        If i = 1 And (Not value) And currentTopHeaterSetpoint > 0 Then
+                        If i = Inputs.Pressure And (Not value) And currentTopHeaterSetpoint > 0 Then
                             TopHeaterSetpoint = 0
                         End If
                         RaiseEvent InputChanged(CType(i, Inputs), value)
@@ -246,7 +246,7 @@ Public Class WRDCntl
                         ' is on and medair is off
                         If currentTopHeaterSetpoint > 0 And _
                         (Not Value) And _
-                        Not outputBank(1) Then
+                        Not outputBank(Outputs.MedAir) Then
                             Exit Property
                         Else
                             SendCommand("O" & CInt(Index).ToString & CStr(IIf(Value, "1 ", "0 ")), 0)
@@ -258,7 +258,7 @@ Public Class WRDCntl
                         ' is on and lowair is off
                         If currentTopHeaterSetpoint > 0 And _
                         (Not Value) And _
-                        (Not outputBank(0)) Then
+                        (Not outputBank(Outputs.LowAir)) Then
                             Exit Property
                         Else
                             SendCommand("O" & CInt(Index).ToString & CStr(IIf(Value, "1 ", "0 ")), 0)
@@ -312,7 +312,7 @@ Public Class WRDCntl
         Set(ByVal Value As Integer)
             ' allow top heater to be turned off only with out a warning
             ' only enable the top heater if required input lines are true
-            If Value = 0 Or (inputBank(1) And (outputBank(0) Or outputBank(1))) Then
+            If Value = 0 Or (inputBank(Inputs.Pressure) And (outputBank(Outputs.LowAir) Or outputBank(Outputs.MedAir))) Then
                 If Value >= 0 And Value <= 550 Then
                     If Value <> currentTopHeaterSetpoint Then
                         SendCommand("T" & Value.ToString & " ", 0)
