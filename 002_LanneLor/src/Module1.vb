@@ -89,7 +89,7 @@ Module Module1
 
         windowIcon = New Icon(Application.StartupPath & "\hmi.ico")
         fMainForm = New frmMain
-        Application.Run(CType(fMainForm, Form))
+        Application.Run(fMainForm)
 
         myTrace.Flush()
 

@@ -128,13 +128,13 @@ Module RecipeClass
             Dim Maj As Integer = 1
             Dim Min As Integer = 1
 
-            Maj = CInt(info.GetInt32("Major_HeatStageData_Version"))
-            Min = CInt(info.GetInt32("Minor_HeatStageData_Version"))
+            Maj = info.GetInt32("Major_HeatStageData_Version")
+            Min = info.GetInt32("Minor_HeatStageData_Version")
             Ver = New Version(Maj, Min)
 
-            PartTargetTemp = CInt(info.GetInt32("Part_Target_Temperature"))
-            BoardHeaterPower = CInt(info.GetInt32("Board_Heater_Power"))
-            HeaterTemp = CInt(info.GetInt32("Top_Heater_Temperature"))
+            PartTargetTemp = info.GetInt32("Part_Target_Temperature")
+            BoardHeaterPower = info.GetInt32("Board_Heater_Power")
+            HeaterTemp = info.GetInt32("Top_Heater_Temperature")
             AirFlow = CType(info.GetInt32("Top_Heater_AirFlow"), AirFlowRate)
             ' TimeSpan is a value type, so GetType works here before Time is assigned.
             Time = CType(info.GetValue("Stage_Heating_Time", Me.Time.GetType), System.TimeSpan)
@@ -258,42 +258,42 @@ Module RecipeClass
             Dim PreData As New HeatStageData
 
 
-            Maj = CInt(info.GetInt32("Major_Recipe_Version"))
-            Min = CInt(info.GetInt32("Minor_Recipe_Version"))
+            Maj = info.GetInt32("Major_Recipe_Version")
+            Min = info.GetInt32("Minor_Recipe_Version")
             Me.Ver = New Version(Maj, Min)
 
             ' The field initializer has already set Description to an array, so GetType can be
             ' called on it here.
             Description = CType(info.GetValue("Description", Me.Description.GetType), String())
             Mode = CType(info.GetInt32("Mode"), RunMode)
-            ReflowTemp = CInt(info.GetInt32("Reflow_Temperature"))
+            ReflowTemp = info.GetInt32("Reflow_Temperature")
             PartDetect = CType(info.GetInt32("Part_Detect_Method"), PartDetectMethod)
             HeatingZones = CType(info.GetInt16("Heating_Zones_Bitmask"), HeatZone)
             ' BoardHeaterPower is stored under the key "Board_Temperature". The key must stay as
             ' it is in both directions, or saved recipes will no longer read.
-            BoardHeaterPower = CInt(info.GetInt32("Board_Temperature"))
-            PreheatStartTemp = CInt(info.GetInt32("Preheat_Start_Temperature"))
+            BoardHeaterPower = info.GetInt32("Board_Temperature")
+            PreheatStartTemp = info.GetInt32("Preheat_Start_Temperature")
             PreheatTime = CType(info.GetValue("Board_Preheat_Time", Me.PreheatTime.GetType), System.TimeSpan)
-            AuxilliaryOutputOn = CBool(info.GetBoolean("Auxilliary_Output_On"))
-            FocusZPos = CSng(info.GetSingle("Focus_Z_Position"))
-            NestZPos = CSng(info.GetSingle("Nest_Z_Position"))
-            PreheatZPos = CSng(info.GetSingle("Preheat_Z_Position"))
-            SoakZPos = CSng(info.GetSingle("Soak_Z_Position"))
-            ReflowZPos = CSng(info.GetSingle("Reflow_Z_Position"))
-            BoardZPos = CSng(info.GetSingle("Board_Z_Position"))
-            BoardPlaceZ = CSng(info.GetSingle("Board_Place_Z_Position"))
-            NestPlaceZ = CSng(info.GetSingle("Nest_Place_Z_Position"))
+            AuxilliaryOutputOn = info.GetBoolean("Auxilliary_Output_On")
+            FocusZPos = info.GetSingle("Focus_Z_Position")
+            NestZPos = info.GetSingle("Nest_Z_Position")
+            PreheatZPos = info.GetSingle("Preheat_Z_Position")
+            SoakZPos = info.GetSingle("Soak_Z_Position")
+            ReflowZPos = info.GetSingle("Reflow_Z_Position")
+            BoardZPos = info.GetSingle("Board_Z_Position")
+            BoardPlaceZ = info.GetSingle("Board_Place_Z_Position")
+            NestPlaceZ = info.GetSingle("Nest_Place_Z_Position")
             PreheatData = CType(info.GetValue("Preheat_Data", PreData.GetType), HeatStageData)
             SoakData = CType(info.GetValue("Soak_Data", PreData.GetType), HeatStageData)
             ReflowData = CType(info.GetValue("Reflow_Data", PreData.GetType), HeatStageData)
             CoolingData = CType(info.GetValue("Cooling_Data", PreData.GetType), HeatStageData)
             TopHeatTeachData = CType(info.GetValue("Top_Heater_Teach_Data", i.GetType), ArrayList)
             BottomHeatTeachData = CType(info.GetValue("Bottom_Heater_Teach_Data", i.GetType), ArrayList)
-            TeachTimeInterval = CSng(info.GetSingle("Teach_Time_Interval"))
+            TeachTimeInterval = info.GetSingle("Teach_Time_Interval")
             ' Only recipes saved at minor version 4 or later carry this key, and GetBoolean throws
             ' on a missing key, so older files skip it and AlwaysUseBoardTC stays False.
             If Min > 3 Then
-                AlwaysUseBoardTC = CBool(info.GetBoolean("Always_Monitor_Board_TC"))
+                AlwaysUseBoardTC = info.GetBoolean("Always_Monitor_Board_TC")
             End If
         End Sub
         Public Overridable Sub GetObjectData(ByVal info As SerializationInfo, ByVal context As StreamingContext) Implements ISerializable.GetObjectData

@@ -118,7 +118,7 @@ Partial Public Class frmMain
 
 			' Initialize the current Z-Axis position indicator once UpdatePosition is added, so a
 			' first reading that arrives in between is not lost
-			lblCurrentZLocation.Text = Format(CSng(tplc.AxisPosition(TriPLC.AxisNumber.Axis1)), "F3")
+			lblCurrentZLocation.Text = Format(tplc.AxisPosition(TriPLC.AxisNumber.Axis1), "F3")
 
 			If tplc.Version > 0 Then
 				If config.AnalogVacuumSwitch Then
