@@ -47,7 +47,7 @@ Public Class CameraView
         If config.MType = MachineType.A Then
             lblZAxisPosition.Text = Format(tplc.AxisPosition(TriPLC.AxisNumber.Axis1), "F3")
             AddHandler tplc.UpdateAxisPosition, AddressOf UpdatePosition
-            AddHandler speedNotifier.SpeedChanged, AddressOf tplcAxisSpeedChanged
+            AddHandler speedNotifier.SpeedChanged, AddressOf speedNotifierSpeedChanged
             grpZAxis.Visible = True
         Else
             grpZAxis.Visible = False
@@ -86,7 +86,7 @@ Public Class CameraView
         End If
         If config.MType = MachineType.A Then
             RemoveHandler tplc.UpdateAxisPosition, AddressOf UpdatePosition
-            RemoveHandler speedNotifier.SpeedChanged, AddressOf tplcAxisSpeedChanged
+            RemoveHandler speedNotifier.SpeedChanged, AddressOf speedNotifierSpeedChanged
         End If
     End Sub
 
@@ -240,7 +240,7 @@ Public Class CameraView
 
     ''' <summary>
     ''' Each speed button sets the velocity first and then notifies listeners, including this form's
-    ''' own tplcAxisSpeedChanged.
+    ''' own speedNotifierSpeedChanged.
     ''' </summary>
     Private Sub radSpeedFull_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radSpeedFull.Click
         tplc.AxisSetVelocity(TriPLC.AxisNumber.Axis1, config.FullSpeed)
@@ -266,7 +266,7 @@ Public Class CameraView
     ''' This keeps the radio buttons in step with speed changes made anywhere, and it may be called
     ''' from another thread.
     ''' </summary>
-    Private Sub tplcAxisSpeedChanged(ByVal NewSpeed As SpeedChangeNotifier.Speed)
+    Private Sub speedNotifierSpeedChanged(ByVal NewSpeed As SpeedChangeNotifier.Speed)
         Select Case NewSpeed
             Case SpeedChangeNotifier.Speed.Seek
                 If radSpeedSeek.InvokeRequired Then

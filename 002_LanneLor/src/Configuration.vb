@@ -63,7 +63,7 @@ Partial Public Class Configuration
     ''' <summary>
     ''' Closes without the assignment to config and the save that OkBtn does.
     ''' </summary>
-    Private Sub CloseBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelBtn.Click
+    Private Sub CancelBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelBtn.Click
         Close()
     End Sub
 

@@ -114,7 +114,7 @@ Partial Public Class frmMain
 			AddHandler tplc.AxisStateChanged, AddressOf AxisStateChanged
 			AddHandler tplc.VacuumSwitchChanged, AddressOf VacuumSwitchChanged
 			AddHandler tplc.OutputChanged, AddressOf tplcOutputChanged
-			AddHandler speedNotifier.SpeedChanged, AddressOf tplcAxisSpeedChanged
+			AddHandler speedNotifier.SpeedChanged, AddressOf speedNotifierSpeedChanged
 
 			' Initialize the current Z-Axis position indicator once UpdatePosition is added, so a
 			' first reading that arrives in between is not lost
@@ -364,19 +364,19 @@ Partial Public Class frmMain
 
 		If InstallOpt.Checked Then
 			If config.MType = MachineType.A Then
-				thread1 = New System.Threading.Thread(AddressOf RunInstallation)
+				cycleThread = New System.Threading.Thread(AddressOf RunInstallation)
 			Else
-				thread1 = New System.Threading.Thread(AddressOf RunInstallationHakko)
+				cycleThread = New System.Threading.Thread(AddressOf RunInstallationHakko)
 			End If
 		Else
 			If config.MType = MachineType.A Then
-				thread1 = New Thread(AddressOf RunRemoval)
+				cycleThread = New Thread(AddressOf RunRemoval)
 			Else
-				thread1 = New Thread(AddressOf RunRemovalHakko)
+				cycleThread = New Thread(AddressOf RunRemovalHakko)
 			End If
 		End If
 
-		thread1.Start()
+		cycleThread.Start()
 	End Sub
 
 	Private Sub graphTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles graphTimer.Tick
@@ -470,8 +470,8 @@ Partial Public Class frmMain
 				tplc.AxisStop(TriPLC.AxisNumber.Axis1)
 			End If
 
-			If Not thread1 Is Nothing Then
-				thread1.Abort()
+			If Not cycleThread Is Nothing Then
+				cycleThread.Abort()
 			End If
 
 			If Running OrElse Teaching Then

@@ -34,7 +34,7 @@ Partial Public Class frmMain
         Else lblAxisBusy.BeginInvoke(New ChangeLabelControlBGColorDelegate(AddressOf ChangeLabelControlBGColor), New Object() {lblAxisBusy, Color.Transparent})
     End Sub
 
-    Private Sub tplcAxisSpeedChanged(ByVal NewSpeed As SpeedChangeNotifier.Speed)
+    Private Sub speedNotifierSpeedChanged(ByVal NewSpeed As SpeedChangeNotifier.Speed)
         Select Case NewSpeed
             Case SpeedChangeNotifier.Speed.Seek
                 ' When already on the UI thread, the box is set directly. Checking one radio

@@ -294,13 +294,13 @@ Partial Public Class frmMain
         tplc.AxisJogStop(TriPLC.AxisNumber.Axis1)
     End Sub
 
-    Private Sub btnMoveTo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMoveTo.KeyPress
+    Private Sub txtMoveTo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMoveTo.KeyPress
         ' Only digits, '.', '-' and backspace get through. Text such as "1.2.3" can still pass,
-        ' and the parse in MoveToCmd_Click catches that.
+        ' and the parse in btnMoveTo_Click catches that.
         e.Handled = (e.KeyChar < "0" Or e.KeyChar > "9") And Not e.KeyChar = "." And Not e.KeyChar = Chr(8) And Not e.KeyChar = "-"
     End Sub
 
-    Private Sub MoveToCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMoveTo.Click
+    Private Sub btnMoveTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMoveTo.Click
         Try
 
             ' CType throws on non-numeric text, and the Catch below turns that into the "must be

@@ -32,7 +32,7 @@ Partial Public Class frmMain
     Public WithEvents BoardTempLbl As Label
     Public WithEvents TopHeaterTempLbl As Label
 
-    Private thread1 As System.Threading.Thread
+    Private cycleThread As System.Threading.Thread
     Private totalTime As TimeSpan
     Private stageTime As TimeSpan
     ' The plot's X axis counts OLE days.

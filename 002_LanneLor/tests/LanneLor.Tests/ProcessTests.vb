@@ -180,8 +180,8 @@ Public Class ProcessTests
                 Member("graphTimer").Start()
                 Member("StageLblAlignment").BackColor = Color.Yellow
                 Dim run As ThreadStart = CType([Delegate].CreateDelegate(GetType(ThreadStart), main, GetType(frmMain).GetMethod(cycle, BindingFlags.Instance Or BindingFlags.NonPublic)), ThreadStart)
-                Member("thread1") = New Thread(run)
-                Member("thread1").Start()
+                Member("cycleThread") = New Thread(run)
+                Member("cycleThread").Start()
             End Sub))
     End Sub
 
@@ -190,7 +190,7 @@ Public Class ProcessTests
         StartBehindKeyCheck(cycle, teach)
         Dim wrd As WRDCntl = CType([Global]("wrd"), WRDCntl)
         Dim hottest As Integer = 0
-        Dim cycleThread As Thread = CType(Member("thread1"), Thread)
+        Dim cycleThread As Thread = CType(Member("cycleThread"), Thread)
         Do Until cycleThread.Join(200)
             hottest = Math.Max(hottest, wrd.Thermocouple(2))
         Loop
@@ -234,7 +234,7 @@ Public Class ProcessTests
         alignButton = "CancelBtn"
         StartBehindKeyCheck("RunRemoval", False)
         Assert.True(SpinUntil(Function() Not CBool([Global]("Running")), 20))
-        Assert.True(CType(Member("thread1"), Thread).Join(2000))
+        Assert.True(CType(Member("cycleThread"), Thread).Join(2000))
         Assert.Equal(-0.2, CType([Global]("tplc"), TriPLC).AxisPosition(TriPLC.AxisNumber.Axis1), 2)
         Assert.Equal(0, CType([Global]("wrd"), WRDCntl).TopHeaterSetpoint)
         Assert.True(OnScreen(Function() main.StartCmd.Enabled))
@@ -285,7 +285,7 @@ Public Class ProcessTests
         Dim wrd As WRDCntl = CType([Global]("wrd"), WRDCntl)
         Assert.True(SpinUntil(Function() wrd.TopHeaterSetpoint = 300, 20))
         main.Invoke(New MethodInvoker(AddressOf main.StopCmd.PerformClick))
-        Assert.False(CType(Member("thread1"), Thread).IsAlive)
+        Assert.False(CType(Member("cycleThread"), Thread).IsAlive)
         Assert.Equal(0, wrd.TopHeaterSetpoint)
         Assert.Equal(0, wrd.BottomHeaterPower)
         Assert.False(wrd.Output(WRDCntl.Outputs.LowAir) Or wrd.Output(WRDCntl.Outputs.MedAir))
