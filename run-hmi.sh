@@ -8,7 +8,7 @@
 set -e
 root=$(cd "$(dirname "$0")" && pwd)
 dir=${1:-/tmp/hmi}
-dotnet build "$root/002_LanneLor/src/LanneLor.vbproj" --artifacts-path "$dir/build" --nologo -v q -clp:ErrorsOnly
+dotnet build "$root/LanneLor/src/LanneLor.vbproj" --artifacts-path "$dir/build" --nologo -v q -clp:ErrorsOnly
 bin=$dir/build/bin/LanneLor/debug
 "$root/stubs/devices/start.sh" "$dir"
 trap '"$root/stubs/devices/stop.sh" "$dir"' EXIT

@@ -1,2 +1,0 @@
-' The tests (002_LanneLor/tests/LanneLor.Tests) reach Module1 and the forms' controls.
-<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("LanneLor.Tests")>
