@@ -36,13 +36,7 @@ Partial Public Class Configuration
         ' Display current config values
         cboCom1.Text = configEdit.Controller1Comm
         cboCom2.Text = configEdit.Controller2Comm
-        ' F3 shows three decimals, so a stored 1.5 appears as "1.500".
-        FullSpeedTxt.Text = configEdit.FullSpeed.ToString("F3")
-        SlowSpeedTxt.Text = configEdit.SlowSpeed.ToString("F3")
-        SeekSpeedTxt.Text = configEdit.SeekSpeed.ToString("F3")
-        DefaultJogSpeedTxt.Text = configEdit.DefaultJogSpeed.ToString("F3")
-        NestClearanceTxt.Text = configEdit.NestClearance.ToString("F3")
-        OpticsClearanceTxt.Text = configEdit.OpticsClearance.ToString("F3")
+        ShowSpeedsAndClearances()
 
         'Display the software version of Controller2 and the HMI
         HMIVersion.Text = Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString 'get HMI.exe version
@@ -58,6 +52,19 @@ Partial Public Class Configuration
             cboCom2.Visible = False
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Shows configEdit's speeds and clearances in the six number boxes.
+    ''' </summary>
+    Private Sub ShowSpeedsAndClearances()
+        ' F3 shows three decimals, so a stored 1.5 appears as "1.500".
+        FullSpeedTxt.Text = configEdit.FullSpeed.ToString("F3")
+        SlowSpeedTxt.Text = configEdit.SlowSpeed.ToString("F3")
+        SeekSpeedTxt.Text = configEdit.SeekSpeed.ToString("F3")
+        DefaultJogSpeedTxt.Text = configEdit.DefaultJogSpeed.ToString("F3")
+        NestClearanceTxt.Text = configEdit.NestClearance.ToString("F3")
+        OpticsClearanceTxt.Text = configEdit.OpticsClearance.ToString("F3")
     End Sub
 
     ''' <summary>
@@ -233,9 +240,10 @@ Partial Public Class Configuration
                     File.Delete(CONFIG_FILE)
                     config = restored
                     config.Save(CONFIG_FILE)
-                    ' config in memory is replaced, and OK now saves it again, but the fields of
-                    ' this dialog still show the earlier values.
+                    ' config in memory is replaced, and OK now saves it again. The number boxes show
+                    ' the restored values, so their Validating handlers write those back.
                     configEdit = config
+                    ShowSpeedsAndClearances()
                     MessageBox.Show("You must restart the software before these settings will take effect.", "Restart the Software", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
             End With

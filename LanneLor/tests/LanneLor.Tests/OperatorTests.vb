@@ -262,6 +262,8 @@ Public Class OperatorTests
         Assert.Equal(1.5!, MIRENOConfigSettings.Load(CONFIG_FILE).FullSpeed)
         Assert.Equal("You must restart the software before these settings will take effect.", said.Last())
         Click(options.OkBtn)
+        ' File > Exit saves the configuration again, after the dialog's boxes have written theirs.
+        OnScreen(Sub() main.Close())
         Assert.Equal(1.5!, MIRENOConfigSettings.Load(CONFIG_FILE).FullSpeed)
     End Sub
 
