@@ -243,6 +243,11 @@ Partial Public Class frmMain
 	End Sub
 
 	Private Sub HomeFinished(ByVal Axis As TriPLC.AxisNumber)
+		' Raised on the controller's thread; the buttons change on the UI thread.
+		If InvokeRequired Then
+			BeginInvoke(New Action(Of TriPLC.AxisNumber)(AddressOf HomeFinished), Axis)
+			Return
+		End If
 		chkNest.Enabled = True
 		chkOptics.Enabled = True
 		StartCmd.Enabled = True

@@ -250,6 +250,16 @@ Partial Public Class frmMain
 #Region "Process Control"
 
     Private Sub SetManualCmds(ByVal state As Boolean)
+        ' The cycle threads end here too; the controls change on the UI thread.
+        If InvokeRequired Then
+            BeginInvoke(New Action(Of Boolean)(AddressOf SetManualCmds), state)
+            Return
+        End If
+        ' The cycle threads end here too; the controls change on the UI thread.
+        If InvokeRequired Then
+            BeginInvoke(New Action(Of Boolean)(AddressOf SetManualCmds), state)
+            Return
+        End If
         btnEnableGraph.Enabled = state
         ChgEditCmd.Enabled = state
         InitCmd.Enabled = state
@@ -341,11 +351,11 @@ Partial Public Class frmMain
 
             processStartTime = Now.Ticks
 
-            MessageBox.Show("Waiting for part placement...")
+            Invoke(New MethodInvoker(Sub() MessageBox.Show("Waiting for part placement...")))
 
-            StageLblAlignment.BackColor = Color.FromArgb(255, 255, 128)
+            StageLblAlignment.BeginInvoke(New ChangeLabelControlBGColorDelegate(AddressOf ChangeLabelControlBGColor), New Object() {StageLblAlignment, Color.FromArgb(255, 255, 128)})
 
-            StageLblBoardPreheat.BackColor = Color.Yellow
+            StageLblBoardPreheat.BeginInvoke(New ChangeLabelControlBGColorDelegate(AddressOf ChangeLabelControlBGColor), New Object() {StageLblBoardPreheat, Color.Yellow})
 
             currentStageStartTime = Now.Ticks
             graphTime = Now.Ticks
@@ -394,12 +404,12 @@ Partial Public Class frmMain
                 'Ask the user if they want to save the new teach values
                 Dim s As SaveTeachDialog = New SaveTeachDialog
 
-                If s.ShowDialog = System.Windows.Forms.DialogResult.Yes Then
+                If CType(Invoke(New Func(Of DialogResult)(AddressOf s.ShowDialog)), DialogResult) = System.Windows.Forms.DialogResult.Yes Then
                     Dim File As IO.FileStream
                     Try
                         File = New IO.FileStream(CurrentRecipeFile, IO.FileMode.Create)
                     Catch ex As Exception
-                        MsgBox("Cannot create/save file " & CurrentRecipeFile & "!")
+                        Invoke(New MethodInvoker(Sub() MsgBox("Cannot create/save file " & CurrentRecipeFile & "!")))
                         EndOfProcessRun()
                         Exit Sub
                     End Try
@@ -409,7 +419,7 @@ Partial Public Class frmMain
                         File.Close()
                     Catch ex As Exception
                         File.Close()
-                        MsgBox("Cannot serialize file " & CurrentRecipeFile)
+                        Invoke(New MethodInvoker(Sub() MsgBox("Cannot serialize file " & CurrentRecipeFile)))
                         EndOfProcessRun()
                         Exit Sub
                     End Try
@@ -439,11 +449,11 @@ Partial Public Class frmMain
         Try
             processStartTime = Now.Ticks
 
-            MessageBox.Show("Waiting for part alignment...")
+            Invoke(New MethodInvoker(Sub() MessageBox.Show("Waiting for part alignment...")))
             'Set the values in the stage display
-            StageLblAlignment.BackColor = Color.FromArgb(255, 255, 128)
+            StageLblAlignment.BeginInvoke(New ChangeLabelControlBGColorDelegate(AddressOf ChangeLabelControlBGColor), New Object() {StageLblAlignment, Color.FromArgb(255, 255, 128)})
 
-            StageLblBoardPreheat.BackColor = Color.Yellow
+            StageLblBoardPreheat.BeginInvoke(New ChangeLabelControlBGColorDelegate(AddressOf ChangeLabelControlBGColor), New Object() {StageLblBoardPreheat, Color.Yellow})
 
             currentStageStartTime = Now.Ticks
             graphTime = Now.Ticks
@@ -474,14 +484,14 @@ Partial Public Class frmMain
             stageDoneEvent.WaitOne()
 
             wrd.Output(WRDCntl.Outputs.Vacuum) = True
-            MessageBox.Show("Remove part from board.")
+            Invoke(New MethodInvoker(Sub() MessageBox.Show("Remove part from board.")))
 
             wrd.TopHeaterSetpoint = 0
             wrd.BottomHeaterPower = 0
             wrd.Output(WRDCntl.Outputs.LowAir) = False
             wrd.Output(WRDCntl.Outputs.MedAir) = False
 
-            MessageBox.Show("Place part in nest.")
+            Invoke(New MethodInvoker(Sub() MessageBox.Show("Place part in nest.")))
             wrd.Output(WRDCntl.Outputs.Vacuum) = False
 
             SetAirFlowRate(CurrentRecipe.CoolingData.AirFlow)
@@ -500,12 +510,12 @@ Partial Public Class frmMain
                 'Ask the user if they want to save the new teach values
                 Dim s As SaveTeachDialog = New SaveTeachDialog
 
-                If s.ShowDialog = System.Windows.Forms.DialogResult.Yes Then
+                If CType(Invoke(New Func(Of DialogResult)(AddressOf s.ShowDialog)), DialogResult) = System.Windows.Forms.DialogResult.Yes Then
                     Dim File As IO.FileStream
                     Try
                         File = New IO.FileStream(CurrentRecipeFile, IO.FileMode.Create)
                     Catch ex As Exception
-                        MsgBox("Cannot create/save file " & CurrentRecipeFile & "!")
+                        Invoke(New MethodInvoker(Sub() MsgBox("Cannot create/save file " & CurrentRecipeFile & "!")))
                         EndOfProcessRun()
                         Exit Sub
                     End Try
@@ -515,7 +525,7 @@ Partial Public Class frmMain
                         File.Close()
                     Catch ex As Exception
                         File.Close()
-                        MsgBox("Cannot serialize file " & CurrentRecipeFile)
+                        Invoke(New MethodInvoker(Sub() MsgBox("Cannot serialize file " & CurrentRecipeFile)))
                         EndOfProcessRun()
                         Exit Sub
                     End Try
@@ -549,7 +559,7 @@ Partial Public Class frmMain
             tplc.Output(TriPLC.Outputs.Optics) = False
             MoveZAxis(CurrentRecipe.NestZPos)
             tplc.Output(TriPLC.Outputs.Nest) = True
-            MessageBox.Show("Place part in nest.")
+            Invoke(New MethodInvoker(Sub() MessageBox.Show("Place part in nest.")))
             If Not PickPart() Then Exit Sub
             tplc.Output(TriPLC.Outputs.Nest) = False
 
@@ -560,9 +570,9 @@ Partial Public Class frmMain
             wrd.Output(WRDCntl.Outputs.Vacuum) = False
             MoveZAxis(CurrentRecipe.PreheatZPos)
 
-            StageLblAlignment.BackColor = Color.FromArgb(255, 255, 128)
+            StageLblAlignment.BeginInvoke(New ChangeLabelControlBGColorDelegate(AddressOf ChangeLabelControlBGColor), New Object() {StageLblAlignment, Color.FromArgb(255, 255, 128)})
 
-            StageLblBoardPreheat.BackColor = Color.Yellow
+            StageLblBoardPreheat.BeginInvoke(New ChangeLabelControlBGColorDelegate(AddressOf ChangeLabelControlBGColor), New Object() {StageLblBoardPreheat, Color.Yellow})
 
             currentStageStartTime = Now.Ticks
             graphTime = Now.Ticks
@@ -627,9 +637,9 @@ Partial Public Class frmMain
             MoveZAxis(CurrentRecipe.PreheatZPos)
 
             'Set the values in the stage display
-            StageLblAlignment.BackColor = Color.FromArgb(255, 255, 128)
+            StageLblAlignment.BeginInvoke(New ChangeLabelControlBGColorDelegate(AddressOf ChangeLabelControlBGColor), New Object() {StageLblAlignment, Color.FromArgb(255, 255, 128)})
 
-            StageLblBoardPreheat.BackColor = Color.Yellow
+            StageLblBoardPreheat.BeginInvoke(New ChangeLabelControlBGColorDelegate(AddressOf ChangeLabelControlBGColor), New Object() {StageLblBoardPreheat, Color.Yellow})
 
             currentStageStartTime = Now.Ticks
             graphTime = Now.Ticks
@@ -712,7 +722,7 @@ Partial Public Class frmMain
 
         If CurrentRecipe.PartDetect = RecipeClass.PartDetectMethod.VacuumSwitch And Not tplc.VacuumSwitch Then
             wrd.Output(WRDCntl.Outputs.Vacuum) = False
-            MessageBox.Show("The vacuum switch did not detect the part.", "Part Not Detected", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Invoke(New MethodInvoker(Sub() MessageBox.Show("The vacuum switch did not detect the part.", "Part Not Detected", MessageBoxButtons.OK, MessageBoxIcon.Error)))
             BeginInvoke(New EventHandler(AddressOf StopCmd_Click), New Object() {StopCmd, EventArgs.Empty})
             Return False
         End If
@@ -731,7 +741,7 @@ Partial Public Class frmMain
                 Thread.Sleep(100)
             Loop
         Else
-            MessageBox.Show("Waiting for part alignment...")
+            Invoke(New MethodInvoker(Sub() MessageBox.Show("Waiting for part alignment...")))
             AlignDone = True
         End If
 
@@ -754,12 +764,12 @@ Partial Public Class frmMain
             'Ask the user if they want to save the new teach values
             Dim s As SaveTeachDialog = New SaveTeachDialog
 
-            If s.ShowDialog = System.Windows.Forms.DialogResult.Yes Then
+            If CType(Invoke(New Func(Of DialogResult)(AddressOf s.ShowDialog)), DialogResult) = System.Windows.Forms.DialogResult.Yes Then
                 Dim File As IO.FileStream
                 Try
                     File = New IO.FileStream(CurrentRecipeFile, IO.FileMode.Create)
                 Catch ex As Exception
-                    MsgBox("Cannot create/save file " & CurrentRecipeFile & "!")
+                    Invoke(New MethodInvoker(Sub() MsgBox("Cannot create/save file " & CurrentRecipeFile & "!")))
                     EndOfProcessRun()
                     Exit Sub
                 End Try
@@ -769,7 +779,7 @@ Partial Public Class frmMain
                     File.Close()
                 Catch ex As Exception
                     File.Close()
-                    MsgBox("Cannot serialize file " & CurrentRecipeFile)
+                    Invoke(New MethodInvoker(Sub() MsgBox("Cannot serialize file " & CurrentRecipeFile)))
                     EndOfProcessRun()
                     Exit Sub
                 End Try

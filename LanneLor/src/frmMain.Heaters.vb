@@ -127,6 +127,11 @@ Partial Public Class frmMain
     ''' zones 1 and 3 on and zone 2 off. Bits other than 1, 4 and 8 reach wrd but have no button.
     ''' </summary>
     Private Sub SetBoardHeaterZones(ByVal Zones As Short)
+        ' Called from the cycle threads; the buttons change on the UI thread.
+        If InvokeRequired Then
+            BeginInvoke(New Action(Of Short)(AddressOf SetBoardHeaterZones), Zones)
+            Return
+        End If
         wrd.Zones = Zones
         If (Zones And 1) = 1 Then
             chkZone1.Checked = True

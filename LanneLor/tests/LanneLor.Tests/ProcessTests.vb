@@ -21,6 +21,8 @@ Public Class ProcessTests
     Private main As frmMain
     Private program, operatorThread As Thread
     Private closing As Boolean
+    ''' <summary>A dialog came up on another thread than the main window's (Mono's ShowDialog then disables the main window from that thread).</summary>
+    Private offScreen As Boolean
     Private alignButton As String = "AlignDoneBtn"
 
     Public Sub New()
@@ -133,6 +135,7 @@ Public Class ProcessTests
         Do Until closing
             Try
                 For Each f As Form In Application.OpenForms
+                    If f.Modal AndAlso CBool(f.Invoke(New Func(Of Boolean)(Function() main.InvokeRequired))) Then offScreen = True
                     If TypeOf f Is SaveTeachDialog Then
                         f.Invoke(New MethodInvoker(Sub()
                                                        CType(f, SaveTeachDialog).SavePlotData = True
@@ -196,6 +199,7 @@ Public Class ProcessTests
         Loop
         Thread.Sleep(500)
         Assert.Equal("", log.ToString())
+        Assert.False(offScreen, "a dialog ran off the main window's thread")
         Assert.False(CBool([Global]("Running")) Or CBool([Global]("Teaching")))
         Assert.True(OnScreen(Function() main.StartCmd.Enabled))
         Assert.Equal(Pale, OnScreen(Function() CType(Member("StageLblCooling"), Label).BackColor.ToArgb()))
