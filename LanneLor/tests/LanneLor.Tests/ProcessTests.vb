@@ -221,6 +221,8 @@ Public Class ProcessTests
     Public Sub RemovalTeachOnMachineTypeARecordsStageTimesAndPlacesThePartInTheNest()
         Launch(MachineType.A)
         [Global]("CurrentRecipe").PartDetect = 1
+        ' The board stage then outlasts a tick of stageTimer (1 s), which measures the time it records.
+        [Global]("CurrentRecipe").PreheatStartTemp = 40
         Dim temps() As Integer = RunToEnd("RunRemoval", True)
         Assert.True(temps(0) > 100 And temps(1) < temps(0), "top heater " & temps(0) & " then " & temps(1))
         Assert.Contains("Waiting for part alignment...", prompts)
