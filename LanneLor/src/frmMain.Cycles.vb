@@ -392,46 +392,7 @@ Partial Public Class frmMain
 
             stageDoneEvent.WaitOne()
 
-            wrd.Output(WRDCntl.Outputs.LowAir) = False
-            wrd.Output(WRDCntl.Outputs.MedAir) = False
-            If config.AirN2Solenoid Then wrd.Output(WRDCntl.Outputs.Auxilliary) = False
-
-            ProcessTimer.Stop()
-            graphTimer.Stop()
-            stageTimer.Stop()
-
-            If Teaching Then
-                'Ask the user if they want to save the new teach values
-                Dim s As SaveTeachDialog = New SaveTeachDialog
-
-                If CType(Invoke(New Func(Of DialogResult)(AddressOf s.ShowDialog)), DialogResult) = System.Windows.Forms.DialogResult.Yes Then
-                    Dim File As IO.FileStream
-                    Try
-                        File = New IO.FileStream(CurrentRecipeFile, IO.FileMode.Create)
-                    Catch ex As Exception
-                        Invoke(New MethodInvoker(Sub() MsgBox("Cannot create/save file " & CurrentRecipeFile & "!")))
-                        EndOfProcessRun()
-                        Exit Sub
-                    End Try
-                    Try
-                        Dim formatter As New Runtime.Serialization.Formatters.Soap.SoapFormatter(Nothing, New StreamingContext(StreamingContextStates.File))
-                        formatter.Serialize(File, CurrentRecipe)
-                        File.Close()
-                    Catch ex As Exception
-                        File.Close()
-                        Invoke(New MethodInvoker(Sub() MsgBox("Cannot serialize file " & CurrentRecipeFile)))
-                        EndOfProcessRun()
-                        Exit Sub
-                    End Try
-
-                    If s.SavePlotData Then
-                        'Save the data collected by the user
-                        processPlot.SaveDataToFile(System.IO.Path.Combine(processPlot.DataPath, System.IO.Path.GetFileNameWithoutExtension(CurrentRecipeFile) & ".obriren"))
-                    End If
-                End If
-            End If
-
-            EndOfProcessRun()
+            FinishProcessRun()
 
         Catch tae As Threading.ThreadAbortException
             Debug.WriteLine("Thread aborted")
@@ -498,46 +459,7 @@ Partial Public Class frmMain
 
             stageDoneEvent.WaitOne()
 
-            wrd.Output(WRDCntl.Outputs.LowAir) = False
-            wrd.Output(WRDCntl.Outputs.MedAir) = False
-            If config.AirN2Solenoid Then wrd.Output(WRDCntl.Outputs.Auxilliary) = False
-
-            ProcessTimer.Stop()
-            graphTimer.Stop()
-            stageTimer.Stop()
-
-            If Teaching Then
-                'Ask the user if they want to save the new teach values
-                Dim s As SaveTeachDialog = New SaveTeachDialog
-
-                If CType(Invoke(New Func(Of DialogResult)(AddressOf s.ShowDialog)), DialogResult) = System.Windows.Forms.DialogResult.Yes Then
-                    Dim File As IO.FileStream
-                    Try
-                        File = New IO.FileStream(CurrentRecipeFile, IO.FileMode.Create)
-                    Catch ex As Exception
-                        Invoke(New MethodInvoker(Sub() MsgBox("Cannot create/save file " & CurrentRecipeFile & "!")))
-                        EndOfProcessRun()
-                        Exit Sub
-                    End Try
-                    Try
-                        Dim formatter As New Runtime.Serialization.Formatters.Soap.SoapFormatter(Nothing, New StreamingContext(StreamingContextStates.File))
-                        formatter.Serialize(File, CurrentRecipe)
-                        File.Close()
-                    Catch ex As Exception
-                        File.Close()
-                        Invoke(New MethodInvoker(Sub() MsgBox("Cannot serialize file " & CurrentRecipeFile)))
-                        EndOfProcessRun()
-                        Exit Sub
-                    End Try
-
-                    If s.SavePlotData Then
-                        'Save the data collected by the user
-                        processPlot.SaveDataToFile(System.IO.Path.Combine(processPlot.DataPath, System.IO.Path.GetFileNameWithoutExtension(CurrentRecipeFile) & ".obriren"))
-                    End If
-                End If
-            End If
-
-            EndOfProcessRun()
+            FinishProcessRun()
 
         Catch tae As Threading.ThreadAbortException
             Debug.WriteLine("Thread aborted")
